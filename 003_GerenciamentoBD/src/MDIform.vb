@@ -1,0 +1,117 @@
+Public Class MDIform
+Dim bdAtual As String
+
+    Private Sub btnAbrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim opf As New OpenFileDialog
+        With opf
+            .Title = "Abrir Base de Dados"
+            .Filter = ("Bases de Dados do InterBase(*.gdb)|*.gdb")
+            If .ShowDialog = DialogResult.OK Then
+                bdAnexada = True
+                carregarBD(.FileName)
+            End If
+        End With
+    End Sub
+
+    Private Sub btnAdicionar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim sfd As New SaveFileDialog
+        With sfd
+            .Title = "Criar uma Base de Dados"
+            .Filter = ("Bases de Dados do InterBase(*.gdb)|*.gdb")
+            If .ShowDialog = DialogResult.OK Then
+
+                Try
+
+                    ' The shared ConexaoOga is replaced with a connection to the newly chosen
+                    ' file.
+                    ConexaoOga = New FirebirdSql.Data.FirebirdClient.FbConnection("user=sysdba;password=masterkey;character set=charset;database=" & sfd.FileName)
+                    ConexaoOga.CreateDatabase()
+                    ConexaoOga.Open()
+                    MessageBox.Show("Base de dados criada com sucesso.")
+                    ' The backup runs only after CreateDatabase and Open both succeed; an
+                    ' exception before this point skips it.
+                    criarBackup(sfd.FileName)
+
+                Catch ex As Exception
+                    MessageBox.Show("Base de dados não foi criada." + vbCrLf + "Erro: " & ex.Message, "Beta QA Manager", MessageBoxButtons.OK)
+                Finally
+                    ' Finally runs whether or not creation succeeded, so carregarBD always
+                    ' receives the chosen path, even after CreateDatabase or Open threw.
+                    carregarBD(sfd.FileName)
+                End Try
+            End If
+        End With
+    End Sub
+
+    Private Sub PáginaInicialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        PáginaInicialToolStripMenuItem.BackColor = Drawing.SystemColors.Highlight
+        SobreToolStripMenuItem.BackColor = Drawing.SystemColors.InactiveCaption
+        ' ShowDialog blocks this form until the start page closes.
+        frmPaginaInicial.ShowDialog()
+
+    End Sub
+
+    Private Sub SobreToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SobreToolStripMenuItem.BackColor = Drawing.SystemColors.Highlight
+        frmCredits.ShowDialog()
+
+    End Sub
+
+    Private Sub SobreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        frmCredits.ShowDialog()
+    End Sub
+
+    Private Sub CriarUmaBaseDeDadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The menu items reuse the button handlers, passing along their own sender and e, which
+        ' those handlers never read.
+        Call Me.btnAdicionar_Click(sender, e)
+    End Sub
+
+    Private Sub BaseDeDadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+    End Sub
+
+    Private Sub AbrirBaseDeDadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Call Me.btnAbrir_Click(sender, e)
+    End Sub
+
+    Private Sub criarBackup(ByVal caminhoBD As String)
+        Dim series As New FirebirdSql.Data.FirebirdClient.FbBackupManager()
+        Dim username As String = "SYSDBA"
+        Dim password As String = "masterkey"
+        Dim dataSource As String = "localhost"
+
+        series.ConnectionString = ("User=" + (username + (";Password=" + (password + (";Database=" + (caminhoBD + (";DataSource=" + (dataSource + ";")))))))) & "Character Set=" & "charset" & ";"
+        ' The backup sits beside the database with ".bak" appended, so "dados.gdb" gives
+        ' "dados.gdb.bak".
+        Dim file As String = caminhoBD & ".bak"
+        series.ServiceName = "service_mgr"
+        series.BackupFiles.Add(New FirebirdSql.Data.FirebirdClient.FbBackupFile(file, 2048))
+        series.Verbose = True
+        ' MetadataOnly backs up the schema without table rows.
+        series.Options = FirebirdSql.Data.FirebirdClient.FbBackupFlags.MetadataOnly
+        series.Action = FirebirdSql.Data.FirebirdClient.FbBackupAction.Backup
+
+        Try
+            ' Backup failures are caught and ignored here, so the create handler still shows its
+            ' success message and loads the new file.
+            series.Execute()
+        Catch exception As Exception
+        End Try
+    End Sub
+
+    Private Sub SobreOprogramaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        SobreOprogramaToolStripMenuItem.BackColor = Drawing.SystemColors.Highlight
+        SobreToolStripMenuItem.BackColor = Drawing.SystemColors.InactiveCaption
+        frmCredits.ShowDialog()
+    End Sub
+
+    Private Sub SairToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Call Me.terminar()
+    End Sub
+
+    Private Sub terminar()
+        Application.Exit()
+    End Sub
+
+End Class
