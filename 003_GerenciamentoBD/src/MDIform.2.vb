@@ -1,4 +1,4 @@
-Public Class MDIform
+Partial Public Class MDIform
 
     ''' <summary>
     ''' End stops the whole process at once, so the closing events of open child forms do not run.

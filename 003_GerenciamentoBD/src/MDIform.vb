@@ -1,4 +1,4 @@
-Public Class MDIform
+Partial Public Class MDIform
 Dim bdAtual As String
 
     Private Sub btnAbrir_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -24,8 +24,8 @@ Dim bdAtual As String
 
                     ' The shared ConexaoOga is replaced with a connection to the newly chosen
                     ' file.
-                    ConexaoOga = New FirebirdSql.Data.FirebirdClient.FbConnection("user=sysdba;password=masterkey;character set=charset;database=" & sfd.FileName)
-                    ConexaoOga.CreateDatabase()
+                    ConexaoOga = New FirebirdSql.Data.FirebirdClient.FbConnection("user=sysdba;password=masterkey;character set=NONE;data source=localhost;database=" & sfd.FileName)
+                    FirebirdSql.Data.FirebirdClient.FbConnection.CreateDatabase(ConexaoOga.ConnectionString)
                     ConexaoOga.Open()
                     MessageBox.Show("Base de dados criada com sucesso.")
                     ' The backup runs only after CreateDatabase and Open both succeed; an
@@ -43,7 +43,7 @@ Dim bdAtual As String
         End With
     End Sub
 
-    Private Sub PáginaInicialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PáginaInicialToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PáginaInicialToolStripMenuItem.Click
         PáginaInicialToolStripMenuItem.BackColor = Drawing.SystemColors.Highlight
         SobreToolStripMenuItem.BackColor = Drawing.SystemColors.InactiveCaption
         ' ShowDialog blocks this form until the start page closes.
@@ -57,11 +57,11 @@ Dim bdAtual As String
 
     End Sub
 
-    Private Sub SobreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SobreToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SobreToolStripMenuItem.Click
         frmCredits.ShowDialog()
     End Sub
 
-    Private Sub CriarUmaBaseDeDadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CriarUmaBaseDeDadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CriarUmaBaseDeDadosToolStripMenuItem.Click
         ' The menu items reuse the button handlers, passing along their own sender and e, which
         ' those handlers never read.
         Call Me.btnAdicionar_Click(sender, e)
@@ -71,7 +71,7 @@ Dim bdAtual As String
 
     End Sub
 
-    Private Sub AbrirBaseDeDadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AbrirBaseDeDadosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AbrirBaseDeDadosToolStripMenuItem.Click
         Call Me.btnAbrir_Click(sender, e)
     End Sub
 
@@ -81,7 +81,7 @@ Dim bdAtual As String
         Dim password As String = "masterkey"
         Dim dataSource As String = "localhost"
 
-        series.ConnectionString = ("User=" + (username + (";Password=" + (password + (";Database=" + (caminhoBD + (";DataSource=" + (dataSource + ";")))))))) & "Character Set=" & "charset" & ";"
+        series.ConnectionString = ("User=" + (username + (";Password=" + (password + (";Database=" + (caminhoBD + (";DataSource=" + (dataSource + ";")))))))) & "Character Set=" & "NONE" & ";"
         ' The backup sits beside the database with ".bak" appended, so "dados.gdb" gives
         ' "dados.gdb.bak".
         Dim file As String = caminhoBD & ".bak"
@@ -100,18 +100,26 @@ Dim bdAtual As String
         End Try
     End Sub
 
-    Private Sub SobreOprogramaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SobreOprogramaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SobreOprogramaToolStripMenuItem.Click
         SobreOprogramaToolStripMenuItem.BackColor = Drawing.SystemColors.Highlight
         SobreToolStripMenuItem.BackColor = Drawing.SystemColors.InactiveCaption
         frmCredits.ShowDialog()
     End Sub
 
-    Private Sub SairToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SairToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SairToolStripMenuItem.Click
         Call Me.terminar()
     End Sub
 
     Private Sub terminar()
         Application.Exit()
+    End Sub
+
+    ''' <summary>
+    ''' Makes the chosen database the one the screens work on: they read it from ConfigBD.ini.
+    ''' </summary>
+    Private Sub carregarBD(ByVal caminhoBD As String)
+        bdAtual = caminhoBD
+        WriteINI("BD", "Caminho", caminhoBD, "C:\Config\ConfigBD.ini")
     End Sub
 
 End Class

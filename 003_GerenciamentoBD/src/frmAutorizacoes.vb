@@ -1,0 +1,11 @@
+Public Class frmAutorizacoes
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        Me.Text = "T-Crypt - Gerenciador - Autorizações"
+    End Sub
+
+    Private Sub frmAutorizacoes_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+        MDIform.ToolStripMDIForm.Enabled = True
+    End Sub
+End Class

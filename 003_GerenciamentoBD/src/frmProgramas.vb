@@ -1,0 +1,11 @@
+Public Class frmProgramas
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        Me.Text = "T-Crypt - Gerenciador - Programas"
+    End Sub
+
+    Private Sub frmProgramas_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+        MDIform.ToolStripMDIForm.Enabled = True
+    End Sub
+End Class

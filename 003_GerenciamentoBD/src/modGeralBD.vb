@@ -1,0 +1,47 @@
+''' <summary>
+''' What the screens of this program share beyond the INI functions of modGeral, which
+''' ConfigInjetor compiles too.
+''' </summary>
+Module modGeralBD
+    ''' <summary>
+    ''' The folder that holds Config\ConfigBD.ini, so that it names the C:\Config\ConfigBD.ini that
+    ''' every screen reads.
+    ''' </summary>
+    Public pathprogramafiles As String = "C:"
+    Public bdAnexada As Boolean
+    Public ConexaoOga As FirebirdSql.Data.FirebirdClient.FbConnection
+
+    ''' <summary>
+    ''' Looks the typed user and password up in NOME_SENHA of the database named in ConfigBD.ini.
+    ''' A match closes the login and shows the main window; otherwise the buttons come back.
+    ''' </summary>
+    Public Sub LerArquivoConfigLogin()
+        With frmLogin
+            If System.IO.File.Exists("C:\Config\ConfigBD.ini") = True Then
+                Dim caminhoBD As String = LeArquivoINI("C:\Config\ConfigBD.ini", "BD", "Caminho", "C:\RalviTor\Ralvitor.FDB")
+                Dim conexao As New FirebirdSql.Data.FirebirdClient.FbConnection("User=SYSDBA;Password=masterkey;Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;")
+                conexao.Open()
+
+                Dim comando As New FirebirdSql.Data.FirebirdClient.FbCommand("select * from NOME_SENHA where NOME = @NOME and SENHA = @SENHA", conexao)
+                comando.Parameters.AddWithValue("@NOME", .txtUserLogin.Text)
+                comando.Parameters.AddWithValue("@SENHA", .txtSenhaLogin.Text)
+                Dim leitor As FirebirdSql.Data.FirebirdClient.FbDataReader = comando.ExecuteReader()
+                Dim encontrado As Boolean = leitor.Read()
+                leitor.Close()
+                conexao.Close()
+
+                If encontrado Then
+                    .Close()
+                    MDIform.Opacity = 1
+                    MDIform.Show()
+                    Exit Sub
+                End If
+                MsgBox("Usuário ou senha incorretos.", MsgBoxStyle.Exclamation, "Login")
+            Else
+                MsgBox("O arquivo [ConfigBD.ini] não foi encontrado.", MsgBoxStyle.Information, "Aviso")
+            End If
+            .btnOkLogin.Enabled = True
+            .cmdCancelarLogin.Enabled = True
+        End With
+    End Sub
+End Module
