@@ -651,7 +651,6 @@ L0:
                                 ", FAX_RESIDENCIAL = @FAX" & _
                                 ", TELEFONE_COMERCIAL = @CELULAR" & _
                                 ", OBSERVACOES = @OBSERVACOES" & _
-                                ", COMPLEMENTO_RESIDENCIAL = @COMPLEMENTO" & _
                                 " where ID_RECEPTOR = @ID"
                     'cria um novo comando para atribuição executando o update
                     mySqlCommand = New FbCommand(sqlString, myConnection)

@@ -459,7 +459,7 @@ ErrorHandler:
                 Catch ex As FbException
                     ' Only this error code gets a message, worded as a duplicate number; any other
                     ' insert failure passes silently.
-                    If ex.ErrorCode = -2147467259 Then
+                    If ex.ErrorCode = 335544665 Then
                         MsgBox("O número do Grupo já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
                     End If
                 End Try

@@ -482,7 +482,7 @@ L0:
                     Catch ExcecaoDesignReceptor
                         ' Only a failure with this ErrorCode is reported, as an ID already in use.
                         ' Other insert errors pass silently.
-                        If (ExcecaoDesignReceptor.ErrorCode = -2147467259) Then
+                        If (ExcecaoDesignReceptor.ErrorCode = 335544665) Then
                             MsgBox("O número do ID já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
                         End If
                     End Try
