@@ -13,7 +13,8 @@ setup() {
         DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb xauth gcc firebird3.0-server firebird3.0-utils
     fi
     # The server on localhost:3050 with SYSDBA / masterkey, as every connection string names them.
-    if ! echo "select 1 from rdb\$database;" | isql-fb -user SYSDBA -password masterkey -q localhost:employee 2>&1 | grep -q "I/O error"; then
+    resposta=$(echo "select 1 from rdb\$database;" | isql-fb -user SYSDBA -password masterkey -q localhost:employee 2>&1 || true)
+    if [[ $resposta != *"I/O error"* ]]; then
         service firebird3.0 stop >/dev/null 2>&1 || true
         echo "create or alter user SYSDBA password 'masterkey' using plugin Srp; commit;" |
             isql-fb -user SYSDBA -q /var/lib/firebird/3.0/system/security3.fdb

@@ -65,6 +65,13 @@ Public Module Ambiente
         Loop
     End Function
 
+    ''' <summary>Types a key into a control, as its KeyPress sees it: True when the control refuses it.</summary>
+    Public Function Tecla(ByVal controle As Control, ByVal caractere As Char) As Boolean
+        Dim evento As New KeyPressEventArgs(caractere)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(controle, {evento})
+        Return evento.Handled
+    End Function
+
     ''' <summary>Lets the forms' pending events and timers run for a while.</summary>
     Public Sub Esperar(ByVal ms As Integer)
         Dim fim As Date = Date.Now.AddMilliseconds(ms)
