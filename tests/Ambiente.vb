@@ -85,7 +85,7 @@ End Module
 ''' <summary>
 ''' Answers the modal boxes that open while it lives, as a user would: it reads each message box's
 ''' text and clicks its first button (Yes, OK) or, with Recusar, its last; a file dialog gets
-''' Arquivo typed in and its Open/Save button clicked.
+''' Arquivo typed in and its Open/Save button clicked; GerenciamentoBD's dialogs are read and closed.
 ''' </summary>
 Public Class Dialogos
     Implements IDisposable
@@ -102,6 +102,9 @@ Public Class Dialogos
                     Textos.Add(CStr(Campo(janela, "msgbox_text")))
                     Dim botoes = CType(Campo(janela, "buttons"), Button()).Where(Function(b) b IsNot Nothing).ToList()
                     If Recusar Then botoes.Last().PerformClick() Else botoes.First().PerformClick()
+                Case "frmPaginaInicial", "frmCredits"
+                    Textos.Add(janela.Text)
+                    janela.Close()
                 Case "DialogForm"
                     Dim dialogo As Object = Campo(janela, "owner")
                     CType(Campo(dialogo, "fileNameComboBox"), ComboBox).Text = Arquivo

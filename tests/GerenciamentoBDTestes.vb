@@ -1,0 +1,126 @@
+Imports System.IO
+Imports System.Reflection
+Imports Xunit
+Imports Gerenciamento_BD
+Imports Gerenciamento_BD.My
+
+''' <summary>GerenciamentoBD's start, login, toolbar and database menu.</summary>
+Public Class GerenciamentoBDTestes
+    Implements IDisposable
+
+    Public Sub New()
+        NovaPasta()
+        Limpar()
+        Sql("insert into NOME_SENHA values ('adm', 's3', 'FULL')")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Fechar()
+    End Sub
+
+    ''' <summary>Starts the program as its MyApplication does and logs in.</summary>
+    Public Shared Function Entrar(ByVal nome As String, ByVal senha As String) As MDIform
+        MyProject.Forms.MDIform.Show()
+        With MyProject.Forms.frmLogin
+            .txtUserLogin.Text = nome
+            .txtSenhaLogin.Text = senha
+            .btnOkLogin.PerformClick()
+        End With
+        Return MyProject.Forms.MDIform
+    End Function
+
+    Public Shared Sub Fechar()
+        MyProject.Forms.frmLogin = Nothing
+        MyProject.Forms.MDIform = Nothing
+    End Sub
+
+    ''' <summary>Focus leaves a screen, as when the user clicks elsewhere.</summary>
+    Public Shared Sub Sair(ByVal tela As Form)
+        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, {EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub Login_Certo_MostraAJanelaPrincipal()
+        Dim mdi As MDIform = Entrar("adm", "s3")
+        Assert.True(MyProject.Forms.frmLogin Is Nothing OrElse Not MyProject.Forms.frmLogin.Visible)
+        Assert.True(mdi.Visible)
+        Assert.Equal(1.0, mdi.Opacity)
+        Assert.True(mdi.ToolStripMDIForm.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Login_Errado_AvisaEDevolveOsBotoes()
+        Using dialogos As New Dialogos
+            Entrar("adm", "errada")
+            Assert.Equal({"Usuário ou senha incorretos."}, dialogos.Textos)
+        End Using
+        With MyProject.Forms.frmLogin
+            Assert.True(.Visible And .btnOkLogin.Enabled And .cmdCancelarLogin.Enabled)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub Login_ComCampoVazio_Avisa()
+        Using dialogos As New Dialogos
+            Entrar("adm", "")
+            Assert.Equal({"Favor preencher todos os campos."}, dialogos.Textos)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub BotoesDaBarra_AbremSuasTelas_ESairDelasReativaABarra()
+        Dim mdi As MDIform = Entrar("adm", "s3")
+        Dim telas As New Dictionary(Of ToolStripButton, Type) From {
+            {mdi.cmdReceptores, GetType(frmReceptores)}, {mdi.cmdProgramas, GetType(frmProgramas)}, {mdi.cmdGrupos, GetType(frmGrupos)},
+            {mdi.cmdGrpRcp, GetType(frmGrpRcp)}, {mdi.cmdAutorizacoes, GetType(frmAutorizacoes)}, {mdi.cmdMensagens, GetType(frmMensagens)},
+            {mdi.cmdAssinantes, GetType(frmAssinantes)}}
+        For Each par In telas
+            par.Key.PerformClick()
+            Dim tela As Form = mdi.MdiChildren.Single()
+            Assert.IsType(par.Value, tela)
+            Assert.False(mdi.ToolStripMDIForm.Enabled)
+            Sair(tela)
+            Assert.True(mdi.ToolStripMDIForm.Enabled)
+            tela.Close()
+        Next
+        Assert.Equal("T-Crypt - Gerenciador - Autorizações", New frmAutorizacoes().Text)
+    End Sub
+
+    <Fact>
+    Public Sub CriarUmaBaseDeDados_CriaOArquivoSeuBackupEApontaOConfigBD()
+        Dim mdi As MDIform = Entrar("adm", "s3")
+        Dim arquivo As String = "/tmp/tcrypt/nova-" & Guid.NewGuid().ToString("N") & ".gdb"
+        Using dialogos As New Dialogos With {.Arquivo = arquivo}
+            mdi.CriarUmaBaseDeDadosToolStripMenuItem.PerformClick()
+            Assert.Equal({"Base de dados criada com sucesso."}, dialogos.Textos)
+        End Using
+        Assert.True(File.Exists(arquivo))
+        Assert.True(File.Exists(arquivo & ".bak"))
+        Assert.Equal(arquivo, LeArquivoINI("C:\Config\ConfigBD.ini", "BD", "Caminho", ""))
+        ConexaoOga.Close()
+        FirebirdSql.Data.FirebirdClient.FbConnection.ClearAllPools()
+        FirebirdSql.Data.FirebirdClient.FbConnection.DropDatabase(ConexaoOga.ConnectionString)
+    End Sub
+
+    <Fact>
+    Public Sub AbrirBaseDeDados_ApontaOConfigBDParaOArquivoEscolhido()
+        Dim mdi As MDIform = Entrar("adm", "s3")
+        Using New Dialogos With {.Arquivo = "/tmp/tcrypt/TCRYPT.FDB"}
+            File.WriteAllText("/tmp/tcrypt/TCRYPT.FDB", "")
+            mdi.AbrirBaseDeDadosToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Equal("/tmp/tcrypt/TCRYPT.FDB", LeArquivoINI("C:\Config\ConfigBD.ini", "BD", "Caminho", ""))
+        Assert.True(bdAnexada)
+    End Sub
+
+    <Fact>
+    Public Sub PaginaInicialESobre_AbremSeusDialogos()
+        Dim mdi As MDIform = Entrar("adm", "s3")
+        Using dialogos As New Dialogos
+            mdi.PáginaInicialToolStripMenuItem.PerformClick()
+            mdi.MenuStrip1.Items("SobreOprogramaToolStripMenuItem").PerformClick()
+            Assert.Equal({"Página Inicial", "Sobre o Programa"}, dialogos.Textos)
+        End Using
+        Assert.Equal("GerenciamentoBD - V 1.0.0.0", MyProject.Forms.frmCredits.lblPrograma.Text)
+    End Sub
+End Class
