@@ -65,10 +65,16 @@ Public Module Ambiente
         Loop
     End Function
 
+    ''' <summary>Raises a control's event as the user's action does, through its On... method.</summary>
+    Public Sub Disparar(ByVal controle As Control, ByVal metodo As String, ByVal evento As EventArgs)
+        GetType(Control).GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {evento.GetType()}, Nothing) _
+            .Invoke(controle, {evento})
+    End Sub
+
     ''' <summary>Types a key into a control, as its KeyPress sees it: True when the control refuses it.</summary>
     Public Function Tecla(ByVal controle As Control, ByVal caractere As Char) As Boolean
         Dim evento As New KeyPressEventArgs(caractere)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(controle, {evento})
+        Disparar(controle, "OnKeyPress", evento)
         Return evento.Handled
     End Function
 

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 Imports Gerenciamento_BD
 Imports Gerenciamento_BD.My
@@ -36,7 +35,7 @@ Public Class GerenciamentoBDTestes
 
     ''' <summary>Focus leaves a screen, as when the user clicks elsewhere.</summary>
     Public Shared Sub Sair(ByVal tela As Form)
-        GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(tela, {EventArgs.Empty})
+        Disparar(tela, "OnLeave", EventArgs.Empty)
     End Sub
 
     <Fact>

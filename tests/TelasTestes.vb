@@ -26,7 +26,7 @@ Public Class TelasTestes
 
     Private Shared Sub Clicar(ByVal grade As DataGridView, ByVal linha As Integer)
         grade.CurrentCell = grade.Rows(linha).Cells(0)
-        GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grade, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Disparar(grade, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
     End Sub
 
     ' ---------------------------------------------------------------- Receptores
@@ -125,5 +125,165 @@ Public Class TelasTestes
         For Each tabela As String In {"ASSINANTES", "AUTORIZACOES", "GRP_X_RCP", "MENSAGENS"}
             Assert.Empty(Linhas("select * from " & tabela))
         Next
+    End Sub
+    ' ---------------------------------------------------------------- Grupos
+
+    <Fact>
+    Public Sub Grupos_ListaEmOrdemENavega()
+        Sql("insert into GRUPOS values (3, 'C')", "insert into GRUPOS values (1, 'A')", "insert into GRUPOS values (2, 'B')")
+        Dim tela = Abrir(Of frmGrupos)(Function(m) m.cmdGrupos)
+        Assert.Equal("1|A", tela.txtNumero.Text & "|" & tela.txtNome.Text)
+        tela.cmdFim.PerformClick()
+        Assert.Equal("3|C", tela.txtNumero.Text & "|" & tela.txtNome.Text)
+        tela.cmdAnterior.PerformClick()
+        Assert.Equal("2|B", tela.txtNumero.Text & "|" & tela.txtNome.Text)
+        tela.cmdInicio.PerformClick()
+        tela.cmdProximo.PerformClick()
+        Assert.Equal("2|B", tela.txtNumero.Text & "|" & tela.txtNome.Text)
+        Clicar(tela.DataGrid, 2)
+        Assert.Equal("3|C", tela.txtNumero.Text & "|" & tela.txtNome.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Grupos_Adicionar_EAvisosDeCampoVazioENumeroRepetido()
+        Sql("insert into GRUPOS values (1, 'A')")
+        Dim tela = Abrir(Of frmGrupos)(Function(m) m.cmdGrupos)
+        Using dialogos As New Dialogos
+            For Each par In {({"", "X"}), ({"9", ""}), ({"1", "Y"}), ({"2", "B"})}
+                tela.cmdAdicionar.PerformClick()
+                tela.txtNumero.Text = par(0)
+                tela.txtNome.Text = par(1)
+                tela.cmdSalvar.PerformClick()
+            Next
+            Assert.Equal({"Favor preencher o campo [Numero].", "Favor preencher o campo [Nome].",
+                          "O número do Grupo já está cadastrado no Banco de Dados. Por favor digite outro."}, dialogos.Textos)
+        End Using
+        Assert.Equal({"1|A", "2|B"}, Linhas("select * from GRUPOS order by GRUPO"))
+        Assert.Equal(2, tela.DataGrid.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Grupos_Editar_RenumeraGrupoEMembros_Remover_EApagaComOsMembros()
+        Sql("insert into GRUPOS values (1, 'A')", "insert into GRUPOS values (2, 'B')", "insert into GRP_X_RCP values (1, 10)", "insert into GRP_X_RCP values (2, 20)")
+        Dim tela = Abrir(Of frmGrupos)(Function(m) m.cmdGrupos)
+        tela.cmdEditar.PerformClick()
+        tela.txtNumero.Text = "5"
+        tela.txtNome.Text = "Novo"
+        tela.cmdSalvar.PerformClick()
+        Assert.Equal({"2|B", "5|Novo"}, Linhas("select * from GRUPOS order by GRUPO"))
+        Assert.Equal({"2|20", "5|10"}, Linhas("select * from GRP_X_RCP order by GRUPO"))
+
+        Clicar(tela.DataGrid, 1)
+        tela.cmdEditar.PerformClick()
+        tela.txtNumero.Text = "-"
+        tela.txtNome.Text = "Outro"
+        tela.cmdSalvar.PerformClick()
+        Assert.Equal({"2|B", "5|Outro"}, Linhas("select * from GRUPOS order by GRUPO"))
+
+        tela.cmdEditar.PerformClick()
+        tela.cmdCancelar.PerformClick()
+        Assert.True(tela.cmdEditar.Enabled And tela.cmdRemover.Enabled And Not tela.cmdSalvar.Enabled And Not tela.txtNumero.Enabled)
+
+        Using dialogos As New Dialogos With {.Recusar = True}
+            tela.cmdRemover.PerformClick()
+            Assert.Equal({"Deseja realmente excluir o programa?"}, dialogos.Textos)
+        End Using
+        Assert.Equal(2, Linhas("select * from GRUPOS").Count)
+        Using New Dialogos
+            tela.cmdRemover.PerformClick()
+        End Using
+        Assert.Equal({"5|Outro"}, Linhas("select * from GRUPOS"))
+        Assert.Equal({"5|10"}, Linhas("select * from GRP_X_RCP"))
+    End Sub
+
+    ' ---------------------------------------------------------------- Grp x Rcp
+
+    <Fact>
+    Public Sub GrpRcp_ListaMembrosDoGrupo_ESalvarIncluiMarcadosEExcluiDesmarcados()
+        Sql("insert into GRUPOS values (1, 'A')", "insert into GRUPOS values (2, 'B')", "insert into GRP_X_RCP values (2, 20)", "insert into GRP_X_RCP values (1, 10)")
+        For Each id As String In {"10", "20", "30"}
+            Sql("insert into ASSINANTES (ID_RECEPTOR, NOME) values (" & id & ", 'n')")
+        Next
+        Dim tela = Abrir(Of frmGrpRcp)(Function(m) m.cmdGrpRcp)
+        Assert.Equal({"A", "B"}, tela.ComboGrupos.Items.Cast(Of String)())
+        tela.ComboGrupos.SelectedIndex = 1
+        Assert.Equal({"10", "20", "30"}, tela.chkListID.Items.Cast(Of String)())
+        Assert.Equal({"20"}, tela.chkListID.CheckedItems.Cast(Of String)())
+
+        tela.cmdEditar.PerformClick()
+        Disparar(tela.chkMarcaTodosIds, "OnClick", EventArgs.Empty)
+        Assert.Equal(3, tela.chkListID.CheckedItems.Count)
+        tela.chkListID.SetItemChecked(1, False)
+        tela.cmdSalvar.PerformClick()
+        Assert.Equal({"1|10", "2|10", "2|30"}, Linhas("select * from GRP_X_RCP order by GRUPO, ID_RECEPTOR"))
+
+        tela.cmdEditar.PerformClick()
+        tela.cmdCancelar.PerformClick()
+        Assert.True(tela.cmdEditar.Enabled And Not tela.cmdSalvar.Enabled And Not tela.chkListID.Enabled)
+    End Sub
+
+    ' ---------------------------------------------------------------- Assinantes
+
+    Private Shared Function Assinante(ByVal tela As frmAssinantes) As String
+        With tela
+            Return String.Join("|", .txtID.Text, .txtNome.Text, .cmbFISJUR.Text, .txtRG.Text, .txtCPFCNPJ.Text, .txtEndereco.Text, .txtNumero.Text, .txtComplemento.Text,
+                               .txtBairro.Text, .txtCidade.Text, .cmbEstado.Text, .txtCEP.Text, .txtTelefone.Text, .txtFax.Text, .txtCelular.Text, .txtObservacoes.Text)
+        End With
+    End Function
+
+    Private Shared Sub InserirAssinantes()
+        Sql("insert into ASSINANTES values (0, 'Zero', 'r', 'c', null, null, 'e', 'n', 'co', 'b', 'ci', 'SP', 'cep', 't', 'f', 'ce', null, null, null, 'o', 'F')",
+            "insert into ASSINANTES values (11, 'Ana', 'r1', 'c1', '2020-01-01', null, 'Rua 1', '10', 'ap', 'B1', 'C1', '??', '11111-111', '(11) 1111-1111', '(11) 2222-2222', '(11) 3333-3333', null, null, null, 'o1', 'F')",
+            "insert into ASSINANTES values (12, 'Bia', 'r2', 'c2', '2020-01-01', null, 'Rua 2', '20', 'cs', 'B2', 'C2', 'RJ', '22222-222', '(22) 1111-1111', '(22) 2222-2222', '(22) 3333-3333', null, null, null, 'o2', 'J')")
+    End Sub
+
+    <Fact>
+    Public Sub Assinantes_ListaNavegaEPesquisa()
+        InserirAssinantes()
+        Dim tela = Abrir(Of frmAssinantes)(Function(m) m.cmdAssinantes)
+        Assert.Equal(2, tela.DataGrid.Rows.Count)
+        Assert.Equal(16, tela.DataGrid.ColumnCount)
+        Assert.Equal("11|Ana|F|r1|c1|Rua 1|10|ap|B1|C1||11111-111|(11) 1111-1111|(11) 2222-2222|(11) 3333-3333|o1", Assinante(tela))
+        tela.cmdFim.PerformClick()
+        Assert.Equal("12|Bia|J|r2|c2|Rua 2|20|cs|B2|C2|RJ|22222-222|(22) 1111-1111|(22) 2222-2222|(22) 3333-3333|o2", Assinante(tela))
+        tela.cmdAnterior.PerformClick()
+        Assert.StartsWith("11|", Assinante(tela))
+        tela.cmdProximo.PerformClick()
+        Assert.StartsWith("12|", Assinante(tela))
+        tela.cmdInicio.PerformClick()
+        Assert.StartsWith("11|", Assinante(tela))
+        Clicar(tela.DataGrid, 1)
+        Assert.StartsWith("12|", Assinante(tela))
+
+        tela.txtPesquisa.Text = "12"
+        Assert.Equal(1, tela.DataGrid.Rows.Count)
+        Assert.StartsWith("12|Bia", Assinante(tela))
+        tela.txtPesquisa.Text = ""
+        Assert.Equal(3, tela.DataGrid.Rows.Count)
+        Assert.True(Tecla(tela.txtPesquisa, "x"c))
+        Assert.False(Tecla(tela.txtPesquisa, "7"c))
+    End Sub
+
+    <Fact>
+    Public Sub Assinantes_EditarSalvar_CampoVazioMantemOValor_RGECPFViramTraco()
+        InserirAssinantes()
+        Dim tela = Abrir(Of frmAssinantes)(Function(m) m.cmdAssinantes)
+        tela.cmdEditar.PerformClick()
+        tela.txtNome.Text = "Ana Maria"
+        tela.txtComplemento.Text = "bloco 2"
+        tela.txtRG.Text = ""
+        tela.txtCPFCNPJ.Text = ""
+        tela.txtCidade.Text = ""
+        tela.cmbEstado.Text = "MG"
+        tela.txtCelular.Text = "(31) 9999-9999"
+        tela.cmdSalvar.PerformClick()
+        Assert.Equal({"11|Ana Maria|-|-|Rua 1|10|bloco 2|B1|C1|MG|11111-111|(11) 1111-1111|(11) 2222-2222|(31) 9999-9999|o1|F"},
+                     Linhas("select ID_RECEPTOR, NOME, RG, CPF, ENDERECO_RESIDENCIAL, NUMERO_RESIDENCIAL, COMPLEMENTO_RESIDENCIAL, BAIRRO_RESIDENCIAL, CIDADE_RESIDENCIAL, " &
+                            "ESTADO_RESIDENCIAL, CEP_RESIDENCIAL, TELEFONE_RESIDENCIAL, FAX_RESIDENCIAL, TELEFONE_COMERCIAL, OBSERVACOES, PFPJ from ASSINANTES where ID_RECEPTOR = 11"))
+        Assert.True(tela.cmdEditar.Enabled And Not tela.cmdSalvar.Enabled)
+
+        tela.cmdEditar.PerformClick()
+        tela.cmdCancelar.PerformClick()
+        Assert.True(tela.cmdEditar.Enabled And Not tela.cmdSalvar.Enabled And Not tela.txtNome.Enabled)
     End Sub
 End Class
