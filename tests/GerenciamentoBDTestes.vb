@@ -8,6 +8,11 @@ Public Class GerenciamentoBDTestes
     Implements IDisposable
 
     Public Sub New()
+        Preparar()
+    End Sub
+
+    ''' <summary>A new working folder and an empty database whose one login is adm / s3.</summary>
+    Public Shared Sub Preparar()
         NovaPasta()
         Limpar()
         Sql("insert into NOME_SENHA values ('adm', 's3', 'FULL')")

@@ -8,9 +8,7 @@ Public Class TelasTestes
     Implements IDisposable
 
     Public Sub New()
-        NovaPasta()
-        Limpar()
-        Sql("insert into NOME_SENHA values ('adm', 's3', 'FULL')")
+        GerenciamentoBDTestes.Preparar()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
