@@ -109,11 +109,11 @@ Public Class GerenciamentoBDTestes
     <Fact>
     Public Sub AbrirBaseDeDados_ApontaOConfigBDParaOArquivoEscolhido()
         Dim mdi As MDIform = Entrar("adm", "s3")
-        Using New Dialogos With {.Arquivo = "/tmp/tcrypt/TCRYPT.FDB"}
-            File.WriteAllText("/tmp/tcrypt/TCRYPT.FDB", "")
+        Using New Dialogos With {.Arquivo = "/tmp/tcrypt/aberta.gdb"}
+            File.WriteAllText("/tmp/tcrypt/aberta.gdb", "")
             mdi.AbrirBaseDeDadosToolStripMenuItem.PerformClick()
         End Using
-        Assert.Equal("/tmp/tcrypt/TCRYPT.FDB", LeArquivoINI("C:\Config\ConfigBD.ini", "BD", "Caminho", ""))
+        Assert.Equal("/tmp/tcrypt/aberta.gdb", LeArquivoINI("C:\Config\ConfigBD.ini", "BD", "Caminho", ""))
         Assert.True(bdAnexada)
     End Sub
 
