@@ -78,14 +78,6 @@ Public Module Ambiente
         Return evento.Handled
     End Function
 
-    ''' <summary>Lets the forms' pending events and timers run for a while.</summary>
-    Public Sub Esperar(ByVal ms As Integer)
-        Dim fim As Date = Date.Now.AddMilliseconds(ms)
-        While Date.Now < fim
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        End While
-    End Sub
 End Module
 
 ''' <summary>
