@@ -1,7 +1,8 @@
-/* T-Crypt database: the tables that the programs read and write. The readers run select *
-   and then GetString(n), so the column order matters; a RESERVADOn column only keeps the next
-   ones at the positions their readers read. Make a database and load this file with:
-   isql-fb -user SYSDBA -password masterkey localhost:/path/TCRYPT.FDB -i schema.sql */
+/* The database of Config BD and Gerenciamento BD: the tables that the programs read and write.
+   The readers run select * and then GetString(n), so the column order matters; a RESERVADOn
+   column only keeps the next ones at the positions their readers read. Make a database and
+   load this file with:
+   isql-fb -user SYSDBA -password masterkey localhost:/path/GERENCIAMENTOBD.FDB -i schema.sql */
 
 CREATE TABLE NOME_SENHA (
     NOME VARCHAR(30),

@@ -4,15 +4,15 @@ Imports FirebirdSql.Data.FirebirdClient
 
 ''' <summary>
 ''' Where a test runs as the programs do: a fresh working folder, in which C:\Config\ConfigBD.ini
-''' and the other Windows paths are literal file names, and the test database of tcrypt.sh.
+''' and the other Windows paths are literal file names, and the test database of run.sh.
 ''' </summary>
 Public Module Ambiente
-    Public ReadOnly CaminhoBD As String = If(Environment.GetEnvironmentVariable("TCRYPT_TESTE_FDB"), "/tmp/tcrypt/TESTE.FDB")
+    Public ReadOnly CaminhoBD As String = If(Environment.GetEnvironmentVariable("GERENCIAMENTOBD_TESTE_FDB"), "/tmp/gerenciamentobd/TESTE.FDB")
     Public ReadOnly Conexao As String = "User=SYSDBA;Password=masterkey;Database=" & CaminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
 
     ''' <summary>A new empty working folder; with ConfigBD.ini naming the test database when asked.</summary>
     Public Sub NovaPasta(Optional ByVal comIni As Boolean = True)
-        Dim pasta As String = Path.Combine(Path.GetTempPath(), "tcrypt-" & Guid.NewGuid().ToString("N"))
+        Dim pasta As String = Path.Combine(Path.GetTempPath(), "gerenciamentobd-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(pasta)
         Directory.SetCurrentDirectory(pasta)
         If comIni Then

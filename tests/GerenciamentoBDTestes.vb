@@ -87,13 +87,13 @@ Public Class GerenciamentoBDTestes
             Assert.True(mdi.ToolStripMDIForm.Enabled)
             tela.Close()
         Next
-        Assert.Equal("T-Crypt - Gerenciador - Autorizações", New frmAutorizacoes().Text)
+        Assert.Equal("Gerenciador - Autorizações", New frmAutorizacoes().Text)
     End Sub
 
     <Fact>
     Public Sub CriarUmaBaseDeDados_CriaOArquivoSeuBackupEApontaOConfigBD()
         Dim mdi As MDIform = Entrar("adm", "s3")
-        Dim arquivo As String = "/tmp/tcrypt/nova-" & Guid.NewGuid().ToString("N") & ".gdb"
+        Dim arquivo As String = "/tmp/gerenciamentobd/nova-" & Guid.NewGuid().ToString("N") & ".gdb"
         Using dialogos As New Dialogos With {.Arquivo = arquivo}
             mdi.CriarUmaBaseDeDadosToolStripMenuItem.PerformClick()
             Assert.Equal({"Base de dados criada com sucesso."}, dialogos.Textos)
@@ -109,11 +109,11 @@ Public Class GerenciamentoBDTestes
     <Fact>
     Public Sub AbrirBaseDeDados_ApontaOConfigBDParaOArquivoEscolhido()
         Dim mdi As MDIform = Entrar("adm", "s3")
-        Using New Dialogos With {.Arquivo = "/tmp/tcrypt/aberta.gdb"}
-            File.WriteAllText("/tmp/tcrypt/aberta.gdb", "")
+        Using New Dialogos With {.Arquivo = "/tmp/gerenciamentobd/aberta.gdb"}
+            File.WriteAllText("/tmp/gerenciamentobd/aberta.gdb", "")
             mdi.AbrirBaseDeDadosToolStripMenuItem.PerformClick()
         End Using
-        Assert.Equal("/tmp/tcrypt/aberta.gdb", LeArquivoINI("C:\Config\ConfigBD.ini", "BD", "Caminho", ""))
+        Assert.Equal("/tmp/gerenciamentobd/aberta.gdb", LeArquivoINI("C:\Config\ConfigBD.ini", "BD", "Caminho", ""))
         Assert.True(bdAnexada)
     End Sub
 

@@ -2,7 +2,7 @@ Public Class frmAutorizacoes
     Inherits System.Windows.Forms.Form
 
     Public Sub New()
-        Me.Text = "T-Crypt - Gerenciador - Autorizações"
+        Me.Text = "Gerenciador - Autorizações"
     End Sub
 
     Private Sub frmAutorizacoes_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave

@@ -2,7 +2,7 @@ Public Class frmMensagens
     Inherits System.Windows.Forms.Form
 
     Public Sub New()
-        Me.Text = "T-Crypt - Gerenciador - Mensagens"
+        Me.Text = "Gerenciador - Mensagens"
     End Sub
 
     Private Sub frmMensagens_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave

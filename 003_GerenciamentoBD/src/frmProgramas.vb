@@ -2,7 +2,7 @@ Public Class frmProgramas
     Inherits System.Windows.Forms.Form
 
     Public Sub New()
-        Me.Text = "T-Crypt - Gerenciador - Programas"
+        Me.Text = "Gerenciador - Programas"
     End Sub
 
     Private Sub frmProgramas_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave

@@ -1,11 +1,11 @@
 #!/usr/bin/env bash
 # The suite's commands (see README.md):
-#   bash tcrypt.sh test        installs what is needed, builds all, makes the test database and runs the tests
-#   bash tcrypt.sh start 001   starts Config Injetor (002: Config BD, 003: GerenciamentoBD) in /tmp/tcrypt/work
+#   bash run.sh test        installs what is needed, builds all, makes the test database and runs the tests
+#   bash run.sh start 001   starts Config Injetor (002: Config BD, 003: GerenciamentoBD) in /tmp/gerenciamentobd/work
 set -euo pipefail
 cd "$(dirname "$0")"
 here=$PWD
-dados=/tmp/tcrypt
+dados=/tmp/gerenciamentobd
 
 setup() {
     if ! command -v mono >/dev/null || ! command -v isql-fb >/dev/null || ! command -v xvfb-run >/dev/null || ! command -v gcc >/dev/null; then
@@ -48,12 +48,12 @@ test)
     ;;
 start)
     setup
-    banco "$dados/TCRYPT.FDB"
+    banco "$dados/GERENCIAMENTOBD.FDB"
     declare -A exe=([001]=001_ConfigInjetor/src/bin/Debug/net48/ConfigInjetor.exe
                     [002]=002_ConfigBD/src/bin/Debug/net48/ConfigBD.exe
                     [003]=003_GerenciamentoBD/src/bin/Debug/net48/GerenciamentoBD.exe)
     mkdir -p "$dados/work" && cd "$dados/work"
-    echo "Database: $dados/TCRYPT.FDB (the path for Config BD); working folder: $PWD"
+    echo "Database: $dados/GERENCIAMENTOBD.FDB (the path for Config BD); working folder: $PWD"
     if [ -n "${DISPLAY:-}" ]; then mono "$here/${exe[$2]}"; else xvfb-run -a mono "$here/${exe[$2]}"; fi
     ;;
 *)
