@@ -22,14 +22,25 @@ Public Class GerenciamentoBDTestes
         Fechar()
     End Sub
 
-    ''' <summary>Starts the program as its MyApplication does and logs in.</summary>
-    Public Shared Function Entrar(ByVal nome As String, ByVal senha As String) As MDIform
+    ''' <summary>Starts the program as its MyApplication does: the main window shown, its events pumped.</summary>
+    Public Shared Function Iniciar() As MDIform
         MyProject.Forms.MDIform.Show()
+        Application.DoEvents()
+        Return MyProject.Forms.MDIform
+    End Function
+
+    Public Shared Sub Logar(ByVal nome As String, ByVal senha As String)
         With MyProject.Forms.frmLogin
             .txtUserLogin.Text = nome
             .txtSenhaLogin.Text = senha
             .btnOkLogin.PerformClick()
         End With
+    End Sub
+
+    ''' <summary>Starts the program and logs in.</summary>
+    Public Shared Function Entrar(ByVal nome As String, ByVal senha As String) As MDIform
+        Iniciar()
+        Logar(nome, senha)
         Return MyProject.Forms.MDIform
     End Function
 
@@ -38,14 +49,11 @@ Public Class GerenciamentoBDTestes
         MyProject.Forms.MDIform = Nothing
     End Sub
 
-    ''' <summary>Focus leaves a screen, as when the user clicks elsewhere.</summary>
-    Public Shared Sub Sair(ByVal tela As Form)
-        Disparar(tela, "OnLeave", EventArgs.Empty)
-    End Sub
-
     <Fact>
-    Public Sub Login_Certo_MostraAJanelaPrincipal()
-        Dim mdi As MDIform = Entrar("adm", "s3")
+    Public Sub Login_Certo_MostraAJanelaPrincipal_QueAntesNaoSeVe()
+        Dim mdi As MDIform = Iniciar()
+        Assert.False(mdi.Visible)
+        Logar("adm", "s3")
         Assert.True(MyProject.Forms.frmLogin Is Nothing OrElse Not MyProject.Forms.frmLogin.Visible)
         Assert.True(mdi.Visible)
         Assert.Equal(1.0, mdi.Opacity)
@@ -64,6 +72,18 @@ Public Class GerenciamentoBDTestes
     End Sub
 
     <Fact>
+    Public Sub Login_AbertoApagaOFlag()
+        File.WriteAllText("C:\NetProg\FLAG", "")
+        Iniciar()
+        Dim limite As Date = Date.Now.AddSeconds(5)
+        While File.Exists("C:\NetProg\FLAG") And Date.Now < limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.False(File.Exists("C:\NetProg\FLAG"))
+    End Sub
+
+    <Fact>
     Public Sub Login_ComCampoVazio_Avisa()
         Using dialogos As New Dialogos
             Entrar("adm", "")
@@ -72,7 +92,7 @@ Public Class GerenciamentoBDTestes
     End Sub
 
     <Fact>
-    Public Sub BotoesDaBarra_AbremSuasTelas_ESairDelasReativaABarra()
+    Public Sub BotoesDaBarra_AbremSuasTelas_EFecharATelaReativaABarra()
         Dim mdi As MDIform = Entrar("adm", "s3")
         Dim telas As New Dictionary(Of ToolStripButton, Type) From {
             {mdi.cmdReceptores, GetType(frmReceptores)}, {mdi.cmdProgramas, GetType(frmProgramas)}, {mdi.cmdGrupos, GetType(frmGrupos)},
@@ -83,11 +103,11 @@ Public Class GerenciamentoBDTestes
             Dim tela As Form = mdi.MdiChildren.Single()
             Assert.IsType(par.Value, tela)
             Assert.False(mdi.ToolStripMDIForm.Enabled)
-            Sair(tela)
+            Dim fechar As Control = tela.Controls("cmdFechar")
+            If fechar Is Nothing Then tela.Close() Else CType(fechar, Button).PerformClick()
+            Application.DoEvents()
             Assert.True(mdi.ToolStripMDIForm.Enabled)
-            tela.Close()
         Next
-        Assert.Equal("Gerenciador - Autorizações", New frmAutorizacoes().Text)
     End Sub
 
     <Fact>

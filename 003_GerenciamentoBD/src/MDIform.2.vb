@@ -9,9 +9,9 @@ Partial Public Class MDIform
 
     ''' <summary>
     ''' Load keeps this window hidden and shows frmLogin instead; the designer also sets Opacity to
-    ''' 0.
+    ''' 0. Shown does the same where the window is shown after Load, as under Mono.
     ''' </summary>
-    Private Sub MDIform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MDIform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load, MyBase.Shown
         Me.Hide()
         frmLogin.Show()
     End Sub

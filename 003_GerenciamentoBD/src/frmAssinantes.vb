@@ -14,9 +14,10 @@ Public Class frmAssinantes
     Dim caminhoBD, pressedButton As String
 
     ''' <summary>
-    ''' Handles the form's Leave event and gives MDIform.ToolStripMDIForm back its Enabled state.
+    ''' Handles the form's Leave and FormClosed events and gives MDIform.ToolStripMDIForm back its
+    ''' Enabled state.
     ''' </summary>
-    Private Sub frmAssinantes_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave
+    Private Sub frmAssinantes_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Leave, MyBase.FormClosed
         'Retorna a janela principal abilitada
         MDIform.ToolStripMDIForm.Enabled = True
 

@@ -2,8 +2,8 @@ Public Class frmGrpRcp
 
     Dim caminhoBD As String
 
-    Private Sub frmGrpRcp_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
-        ' Re-enables the main window toolbar when this form loses focus.
+    Private Sub frmGrpRcp_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosed
+        ' Re-enables the main window toolbar when this form loses focus or closes.
         MDIform.ToolStripMDIForm.Enabled = True
     End Sub
 

@@ -9,9 +9,9 @@ Public Class frmGrupos
     Private pressedButton As String
 
     ''' <summary>
-    ''' Re-enables the MDI toolbar when focus leaves this form.
+    ''' Re-enables the MDI toolbar when focus leaves this form or it closes.
     ''' </summary>
-    Private Sub frmGrupos_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub frmGrupos_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosed
         MDIform.ToolStripMDIForm.Enabled = True
     End Sub
 

@@ -161,6 +161,7 @@ Partial Class frmLogin
         '
         'tmrFlagLogin
         '
+        Me.tmrFlagLogin.Enabled = True
         Me.tmrFlagLogin.Interval = 1000
         '
         'frmLogin

@@ -5,7 +5,7 @@ Public Class frmProgramas
         Me.Text = "Gerenciador - Programas"
     End Sub
 
-    Private Sub frmProgramas_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub frmProgramas_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosed
         MDIform.ToolStripMDIForm.Enabled = True
     End Sub
 End Class

@@ -15,9 +15,9 @@ Public Class frmReceptores
     Private numTotalIDs As Integer
 
     ''' <summary>
-    ''' Turns MDIform's toolbar back on when this form loses focus.
+    ''' Turns MDIform's toolbar back on when this form loses focus or closes.
     ''' </summary>
-    Private Sub frmReceptores_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
+    Private Sub frmReceptores_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosed
         MDIform.ToolStripMDIForm.Enabled = True
     End Sub
 

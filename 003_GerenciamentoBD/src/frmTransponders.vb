@@ -1,7 +1,7 @@
 Public Class frmTransponders
 
-    Private Sub frmTransponders_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
-        ' Each time focus leaves this window, the main window's toolbar is re-enabled.
+    Private Sub frmTransponders_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosed
+        ' Each time focus leaves this window or it closes, the main window's toolbar is re-enabled.
         MDIform.ToolStripMDIForm.Enabled = True
     End Sub
 
