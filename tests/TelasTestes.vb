@@ -100,29 +100,35 @@ Public Class TelasTestes
             Assert.Equal({"O número do ID já está cadastrado no Banco de Dados. Por favor digite outro."}, dialogos.Textos)
         End Using
         Assert.Equal({"7|MORTO"}, Linhas("select ID_RECEPTOR, STATUS from RECEPTORES"))
+        Assert.Empty(Linhas("select * from ASSINANTES"))
+        Assert.Empty(Linhas("select * from AUTORIZACOES"))
+        Assert.Equal(New Byte() {0, 0}, File.ReadAllBytes("C:\Netprog\EMM.bin"))
     End Sub
 
     <Fact>
-    Public Sub Receptores_Editar_VivoAtualizaEAcrescenta_MortoAtualizaEApagaOsVinculos()
-        Sql("insert into RECEPTORES (ID_RECEPTOR, PART_NUMBER, VERSAO_HW, VERSAO_SW, STATUS) values (8, '8', '-', '-', 'MORTO')")
+    Public Sub Receptores_Editar_VivoAtualizaEAcrescenta_MortoAtualizaEApagaOsVinculos_ONovoSalvarNoRegistroMostrado()
+        Sql("insert into RECEPTORES (ID_RECEPTOR, PART_NUMBER, VERSAO_HW, VERSAO_SW, STATUS) values (4, '4', '-', '-', 'VIVO')",
+            "insert into RECEPTORES (ID_RECEPTOR, PART_NUMBER, VERSAO_HW, VERSAO_SW, STATUS) values (8, '8', '-', '-', 'MORTO')")
         Dim tela = Abrir(Of frmReceptores)(Function(m) m.cmdReceptores)
+        tela.cmdFim.PerformClick()
         tela.cmdEditar.PerformClick()
         tela.cmbStatus.Text = "VIVO"
         tela.txtVersaoSW.Text = "2.1"
         tela.cmdSalvar.PerformClick()
-        Assert.Equal({"8|8|-|2.1|VIVO"}, Linhas("select ID_RECEPTOR, PART_NUMBER, VERSAO_HW, VERSAO_SW, STATUS from RECEPTORES"))
-        Assert.Single(Linhas("select * from ASSINANTES where ID_RECEPTOR = 8"))
-        Assert.Single(Linhas("select * from AUTORIZACOES where ID_RECEPTOR = 8"))
+        Assert.Equal({"4|4|-|-|VIVO", "8|8|-|2.1|VIVO"}, Linhas("select ID_RECEPTOR, PART_NUMBER, VERSAO_HW, VERSAO_SW, STATUS from RECEPTORES order by ID_RECEPTOR"))
+        Assert.Equal({"8"}, Linhas("select ID_RECEPTOR from ASSINANTES"))
+        Assert.Equal({"8"}, Linhas("select ID_RECEPTOR from AUTORIZACOES"))
 
-        Sql("insert into GRP_X_RCP values (1, 8)", "insert into MENSAGENS values (8)")
-        tela.DataGrid.CurrentCell = tela.DataGrid.Rows(0).Cells(0)
+        Sql("insert into GRP_X_RCP values (1, 4)", "insert into MENSAGENS values (4)", "insert into AUTORIZACOES (ID_RECEPTOR, PACOTE) values (4, '0')")
+        Assert.Equal("4|VIVO|4|-|-", Receptor(tela))
         tela.cmdEditar.PerformClick()
         tela.cmbStatus.Text = "MORTO"
         tela.cmdSalvar.PerformClick()
-        Assert.Equal({"8|MORTO"}, Linhas("select ID_RECEPTOR, STATUS from RECEPTORES"))
-        For Each tabela As String In {"ASSINANTES", "AUTORIZACOES", "GRP_X_RCP", "MENSAGENS"}
-            Assert.Empty(Linhas("select * from " & tabela))
-        Next
+        Assert.Equal({"4|4|-|-|MORTO", "8|8|-|2.1|VIVO"}, Linhas("select ID_RECEPTOR, PART_NUMBER, VERSAO_HW, VERSAO_SW, STATUS from RECEPTORES order by ID_RECEPTOR"))
+        Assert.Equal({"8"}, Linhas("select ID_RECEPTOR from ASSINANTES"))
+        Assert.Equal({"8"}, Linhas("select ID_RECEPTOR from AUTORIZACOES"))
+        Assert.Empty(Linhas("select * from GRP_X_RCP"))
+        Assert.Empty(Linhas("select * from MENSAGENS"))
     End Sub
     ' ---------------------------------------------------------------- Grupos
 
@@ -161,22 +167,23 @@ Public Class TelasTestes
     End Sub
 
     <Fact>
-    Public Sub Grupos_Editar_RenumeraGrupoEMembros_Remover_EApagaComOsMembros()
+    Public Sub Grupos_Editar_RenumeraGrupoEMembros_Remover_EApagaComOsMembros_ONovoSalvarNoRegistroMostrado()
         Sql("insert into GRUPOS values (1, 'A')", "insert into GRUPOS values (2, 'B')", "insert into GRP_X_RCP values (1, 10)", "insert into GRP_X_RCP values (2, 20)")
         Dim tela = Abrir(Of frmGrupos)(Function(m) m.cmdGrupos)
+        tela.cmdFim.PerformClick()
         tela.cmdEditar.PerformClick()
         tela.txtNumero.Text = "5"
         tela.txtNome.Text = "Novo"
         tela.cmdSalvar.PerformClick()
-        Assert.Equal({"2|B", "5|Novo"}, Linhas("select * from GRUPOS order by GRUPO"))
-        Assert.Equal({"2|20", "5|10"}, Linhas("select * from GRP_X_RCP order by GRUPO"))
+        Assert.Equal({"1|A", "5|Novo"}, Linhas("select * from GRUPOS order by GRUPO"))
+        Assert.Equal({"1|10", "5|20"}, Linhas("select * from GRP_X_RCP order by GRUPO"))
 
-        Clicar(tela.DataGrid, 1)
+        Assert.Equal("1|A", tela.txtNumero.Text & "|" & tela.txtNome.Text)
         tela.cmdEditar.PerformClick()
         tela.txtNumero.Text = "-"
         tela.txtNome.Text = "Outro"
         tela.cmdSalvar.PerformClick()
-        Assert.Equal({"2|B", "5|Outro"}, Linhas("select * from GRUPOS order by GRUPO"))
+        Assert.Equal({"1|Outro", "5|Novo"}, Linhas("select * from GRUPOS order by GRUPO"))
 
         tela.cmdEditar.PerformClick()
         tela.cmdCancelar.PerformClick()
@@ -187,18 +194,19 @@ Public Class TelasTestes
             Assert.Equal({"Deseja realmente excluir o programa?"}, dialogos.Textos)
         End Using
         Assert.Equal(2, Linhas("select * from GRUPOS").Count)
+        Assert.Equal("1|Outro", tela.txtNumero.Text & "|" & tela.txtNome.Text)
         Using New Dialogos
             tela.cmdRemover.PerformClick()
         End Using
-        Assert.Equal({"5|Outro"}, Linhas("select * from GRUPOS"))
-        Assert.Equal({"5|10"}, Linhas("select * from GRP_X_RCP"))
+        Assert.Equal({"5|Novo"}, Linhas("select * from GRUPOS"))
+        Assert.Equal({"5|20"}, Linhas("select * from GRP_X_RCP"))
     End Sub
 
     ' ---------------------------------------------------------------- Grp x Rcp
 
     <Fact>
-    Public Sub GrpRcp_ListaMembrosDoGrupo_ESalvarIncluiMarcadosEExcluiDesmarcados()
-        Sql("insert into GRUPOS values (1, 'A')", "insert into GRUPOS values (2, 'B')", "insert into GRP_X_RCP values (2, 20)", "insert into GRP_X_RCP values (1, 10)")
+    Public Sub GrpRcp_ListaMembrosDoGrupoEscolhido_ESalvarIncluiMarcadosEExcluiDesmarcados()
+        Sql("insert into GRUPOS values (1, 'A')", "insert into GRUPOS values (3, 'B')", "insert into GRP_X_RCP values (3, 20)", "insert into GRP_X_RCP values (1, 10)")
         For Each id As String In {"10", "20", "30"}
             Sql("insert into ASSINANTES (ID_RECEPTOR, NOME) values (" & id & ", 'n')")
         Next
@@ -213,7 +221,7 @@ Public Class TelasTestes
         Assert.Equal(3, tela.chkListID.CheckedItems.Count)
         tela.chkListID.SetItemChecked(1, False)
         tela.cmdSalvar.PerformClick()
-        Assert.Equal({"1|10", "2|10", "2|30"}, Linhas("select * from GRP_X_RCP order by GRUPO, ID_RECEPTOR"))
+        Assert.Equal({"1|10", "3|10", "3|30"}, Linhas("select * from GRP_X_RCP order by GRUPO, ID_RECEPTOR"))
 
         tela.cmdEditar.PerformClick()
         tela.cmdCancelar.PerformClick()
@@ -263,11 +271,12 @@ Public Class TelasTestes
     End Sub
 
     <Fact>
-    Public Sub Assinantes_EditarSalvar_CampoVazioMantemOValor_RGECPFViramTraco()
+    Public Sub Assinantes_EditarSalvar_CampoVazioMantemOValor_RGECPFViramTraco_ONovoSalvarNoRegistroMostrado()
         InserirAssinantes()
         Dim tela = Abrir(Of frmAssinantes)(Function(m) m.cmdAssinantes)
+        tela.cmdFim.PerformClick()
         tela.cmdEditar.PerformClick()
-        tela.txtNome.Text = "Ana Maria"
+        tela.txtNome.Text = "Bia Maria"
         tela.txtComplemento.Text = "bloco 2"
         tela.txtRG.Text = ""
         tela.txtCPFCNPJ.Text = ""
@@ -275,10 +284,16 @@ Public Class TelasTestes
         tela.cmbEstado.Text = "MG"
         tela.txtCelular.Text = "(31) 9999-9999"
         tela.cmdSalvar.PerformClick()
-        Assert.Equal({"11|Ana Maria|-|-|Rua 1|10|bloco 2|B1|C1|MG|11111-111|(11) 1111-1111|(11) 2222-2222|(31) 9999-9999|o1|F"},
+        Assert.Equal({"12|Bia Maria|-|-|Rua 2|20|bloco 2|B2|C2|MG|22222-222|(22) 1111-1111|(22) 2222-2222|(31) 9999-9999|o2|J"},
                      Linhas("select ID_RECEPTOR, NOME, RG, CPF, ENDERECO_RESIDENCIAL, NUMERO_RESIDENCIAL, COMPLEMENTO_RESIDENCIAL, BAIRRO_RESIDENCIAL, CIDADE_RESIDENCIAL, " &
-                            "ESTADO_RESIDENCIAL, CEP_RESIDENCIAL, TELEFONE_RESIDENCIAL, FAX_RESIDENCIAL, TELEFONE_COMERCIAL, OBSERVACOES, PFPJ from ASSINANTES where ID_RECEPTOR = 11"))
+                            "ESTADO_RESIDENCIAL, CEP_RESIDENCIAL, TELEFONE_RESIDENCIAL, FAX_RESIDENCIAL, TELEFONE_COMERCIAL, OBSERVACOES, PFPJ from ASSINANTES where ID_RECEPTOR = 12"))
         Assert.True(tela.cmdEditar.Enabled And Not tela.cmdSalvar.Enabled)
+
+        Assert.StartsWith("11|Ana|", Assinante(tela))
+        tela.cmdEditar.PerformClick()
+        tela.txtObservacoes.Text = "nova"
+        tela.cmdSalvar.PerformClick()
+        Assert.Equal({"0|Zero|o", "11|Ana|nova", "12|Bia Maria|o2"}, Linhas("select ID_RECEPTOR, NOME, OBSERVACOES from ASSINANTES order by ID_RECEPTOR"))
 
         tela.cmdEditar.PerformClick()
         tela.cmdCancelar.PerformClick()

@@ -355,13 +355,14 @@ L0:
             'Reprocessa o Grid
             Call PreencherGridAssinantes()
 
-            ' The buttons are re-enabled whether the update succeeded or not. A failed update
-            ' shows the old values once the grid is reloaded.
+            ' The buttons are re-enabled whether the update succeeded or not. The reload made
+            ' the first row current, so the fields show it, as Início does.
             .cmdEditar.Enabled = True
             .cmdAnterior.Enabled = True
             .cmdProximo.Enabled = True
             .cmdInicio.Enabled = True
             .cmdFim.Enabled = True
+            Call cmdInicio_Click(sender, e)
 
         End With
     End Sub

@@ -1,6 +1,8 @@
 Public Class frmGrpRcp
 
     Dim caminhoBD As String
+    ' The GRUPO of each combo entry, in the combo's order.
+    Dim grupos As New List(Of String)
 
     Private Sub frmGrpRcp_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave, Me.FormClosed
         ' Re-enables the main window toolbar when this form loses focus or closes.
@@ -59,6 +61,7 @@ L0:
 
                 ' The second column of GRUPOS is the text shown in the combo.
                 .ComboGrupos.Items.Add(sqlLeitor.GetString(1))
+                grupos.Add(sqlLeitor.GetString(0))
                 Application.DoEvents()
 
                 i = i + 1
@@ -85,10 +88,7 @@ L0:
             .chkListID.Items.Clear()
 
             Dim grupo As String
-            ' The group key is the combo position plus one, so the third entry (index 2) becomes
-            ' "3". This matches only while GRUPOS, read in GRUPO order, holds groups numbered from
-            ' 1 with no gaps.
-            grupo = .ComboGrupos.SelectedIndex + 1
+            grupo = grupos.ElementAtOrDefault(.ComboGrupos.SelectedIndex)
 
             Dim sqlComand As FirebirdSql.Data.FirebirdClient.FbCommand
             Dim SqlComando As FirebirdSql.Data.FirebirdClient.FbCommand
@@ -229,9 +229,8 @@ L0:
 
             i = 0
 
-            ' Same position-based key as on selection. With nothing selected, SelectedIndex is -1,
-            ' so the key becomes "0".
-            grupo = .ComboGrupos.SelectedIndex + 1
+            ' With nothing selected the list is empty, so nothing is written.
+            grupo = grupos.ElementAtOrDefault(.ComboGrupos.SelectedIndex)
 
             Dim sqlComand As FirebirdSql.Data.FirebirdClient.FbCommand
             Dim FdbConect As FirebirdSql.Data.FirebirdClient.FbConnection

@@ -348,6 +348,8 @@ ErrorHandler:
                     .cmdProximo.Enabled = True
                     .cmdInicio.Enabled = True
                     .cmdFim.Enabled = True
+                    ' The refill made the first row current, so the fields show it too.
+                    Call cmdInicio_Click(sender, e)
 
                 Case Is = "ADICIONAR"
 
@@ -364,6 +366,7 @@ ErrorHandler:
                     .cmdProximo.Enabled = True
                     .cmdInicio.Enabled = True
                     .cmdFim.Enabled = True
+                    Call cmdInicio_Click(sender, e)
 
             End Select
 
@@ -425,6 +428,7 @@ ErrorHandler:
             .cmdFim.Enabled = True
             .cmdAdicionar.Enabled = True
             .cmdRemover.Enabled = True
+            Call cmdInicio_Click(sender, e)
 
         End With
 

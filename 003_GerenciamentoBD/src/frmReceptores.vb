@@ -217,6 +217,8 @@ L0:
                     .cmdProximo.Enabled = True
                     .cmdInicio.Enabled = True
                     .cmdFim.Enabled = True
+                    ' The refill made the first row current, so the fields show it too.
+                    Call cmdInicio_Click(sender, e)
 
                 Case "ADICIONAR"
                     .txtIDReceptor.Enabled = False
@@ -240,6 +242,7 @@ L0:
                     .cmdProximo.Enabled = True
                     .cmdInicio.Enabled = True
                     .cmdFim.Enabled = True
+                    Call cmdInicio_Click(sender, e)
 
 
             End Select
@@ -280,7 +283,7 @@ L0:
             If (.DataGrid.Rows.Item(.DataGrid.CurrentRow.Index).Selected = True) Then
 
                 ' The WHERE key comes from the grid row, and the inserts below use the text box.
-                ' cmdEditar locks the text box, so the two match.
+                ' cmdEditar locks the text box, and every refill shows the current row in it.
                 strIDRCPGRID = .DataGrid.Item(0, .DataGrid.CurrentRow.Index).Value
                 strIDRCP = .txtIDReceptor.Text
                 strStatRCP = .cmbStatus.Text
@@ -480,10 +483,12 @@ L0:
                     Try
                         comando.ExecuteNonQuery()
                     Catch ExcecaoDesignReceptor
-                        ' Only a failure with this ErrorCode is reported, as an ID already in use.
-                        ' Other insert errors pass silently.
+                        ' Only a failure with this ErrorCode is reported, as an ID already in use,
+                        ' and nothing more is written. Other insert errors pass silently.
                         If (ExcecaoDesignReceptor.ErrorCode = 335544665) Then
                             MsgBox("O número do ID já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
+                            conexaoBD.Close()
+                            Exit Sub
                         End If
                     End Try
 
