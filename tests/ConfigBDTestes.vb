@@ -76,6 +76,19 @@ Public Class ConfigBDTestes
     End Sub
 
     <Fact>
+    Public Sub Salvar_ComBancoInexistente_AvisaENaoMudaOIni()
+        NovaPasta()
+        Using dialogos As New Dialogos
+            MyProject.Forms.frmPrincipal.Show()
+            Preencher("tel", "s1", "tec", "s2", "adm", "s3")
+            MyProject.Forms.frmPrincipal.txtCaminhoBD.Text = "/tmp/gerenciamentobd/nao-existe.fdb"
+            MyProject.Forms.frmPrincipal.btnSalvar.PerformClick()
+            Assert.StartsWith("Os dados não foram salvos.", dialogos.Textos.Last())
+        End Using
+        Assert.Contains("Caminho=" & CaminhoBD, File.ReadAllText("C:\Config\ConfigBD.ini"))
+    End Sub
+
+    <Fact>
     Public Sub Limpar_EsvaziaOsCampos()
         NovaPasta()
         Using New Dialogos

@@ -98,6 +98,11 @@ Public Class TelasTestes
             tela.txtIDReceptor.Text = "7"
             tela.cmdSalvar.PerformClick()
             Assert.Equal({"O número do ID já está cadastrado no Banco de Dados. Por favor digite outro."}, dialogos.Textos)
+            dialogos.Textos.Clear()
+            tela.cmdAdicionar.PerformClick()
+            tela.txtIDReceptor.Text = "40000"
+            tela.cmdSalvar.PerformClick()
+            Assert.Equal({"O número do ID deve ser no máximo 32767."}, dialogos.Textos)
         End Using
         Assert.Equal({"7|MORTO"}, Linhas("select ID_RECEPTOR, STATUS from RECEPTORES"))
         Assert.Empty(Linhas("select * from ASSINANTES"))
@@ -179,6 +184,15 @@ Public Class TelasTestes
         Assert.Equal({"1|10", "5|20"}, Linhas("select * from GRP_X_RCP order by GRUPO"))
 
         Assert.Equal("1|A", tela.txtNumero.Text & "|" & tela.txtNome.Text)
+        Using dialogos As New Dialogos
+            tela.cmdEditar.PerformClick()
+            tela.txtNumero.Text = "5"
+            tela.cmdSalvar.PerformClick()
+            Assert.StartsWith("O Grupo não foi salvo.", dialogos.Textos.Single())
+        End Using
+        Assert.Equal({"1|A", "5|Novo"}, Linhas("select * from GRUPOS order by GRUPO"))
+        Assert.Equal({"1|10", "5|20"}, Linhas("select * from GRP_X_RCP order by GRUPO"))
+
         tela.cmdEditar.PerformClick()
         tela.txtNumero.Text = "-"
         tela.txtNome.Text = "Outro"
@@ -224,8 +238,10 @@ Public Class TelasTestes
         Assert.Equal({"1|10", "3|10", "3|30"}, Linhas("select * from GRP_X_RCP order by GRUPO, ID_RECEPTOR"))
 
         tela.cmdEditar.PerformClick()
+        tela.chkListID.SetItemChecked(1, True)
         tela.cmdCancelar.PerformClick()
         Assert.True(tela.cmdEditar.Enabled And Not tela.cmdSalvar.Enabled And Not tela.chkListID.Enabled)
+        Assert.Equal({"10", "30"}, tela.chkListID.CheckedItems.Cast(Of String)())
     End Sub
 
     ' ---------------------------------------------------------------- Assinantes
@@ -264,6 +280,14 @@ Public Class TelasTestes
         tela.txtPesquisa.Text = "12"
         Assert.Equal(1, tela.DataGrid.Rows.Count)
         Assert.StartsWith("12|Bia", Assinante(tela))
+        ' A search that finds nothing gives its connection back, so the next one reuses it.
+        Dim conexoes = Function() CInt(Linhas("select count(*) from MON$ATTACHMENTS").Single())
+        Dim antes As Integer = conexoes()
+        For Each id As String In {"9", "99", "999"}
+            tela.txtPesquisa.Text = id
+            Assert.Equal(0, tela.DataGrid.Rows.Count)
+        Next
+        Assert.InRange(conexoes() - antes, 0, 1)
         tela.txtPesquisa.Text = ""
         Assert.Equal(3, tela.DataGrid.Rows.Count)
         Assert.True(Tecla(tela.txtPesquisa, "x"c))

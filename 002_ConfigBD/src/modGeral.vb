@@ -15,6 +15,10 @@ Module modGeral
     ByVal lpFileName As String) As Integer
     '############################# FIM DA DECLARAÇÃO DA API ############################################
 
+    ''' <summary>The server's login, from the appSettings of ConfigBD.exe.config.</summary>
+    Public ReadOnly UsuarioBD As String = System.Configuration.ConfigurationManager.AppSettings("UsuarioBD")
+    Public ReadOnly SenhaBD As String = System.Configuration.ConfigurationManager.AppSettings("SenhaBD")
+
     Public Sub SalvarArquivoConfig()
         With frmPrincipal
             If .txtCaminhoBD.Text <> "" And _
@@ -25,9 +29,16 @@ Module modGeral
                .txtSenhaTec.Text <> "" And _
                .txtSenhaTlmkt.Text <> "" Then
 
+                ' The logins go first, so a database that can't be opened or written leaves the
+                ' INI as it was.
+                Try
+                    gravarBD()
+                Catch ex As Exception
+                    MsgBox("Os dados não foram salvos." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                    Exit Sub
+                End Try
                 'Salva o caminho do BD no arquivo INI
                 WriteINI("BD", "Caminho", .txtCaminhoBD.Text, "C:\Config\ConfigBD.ini")
-                gravarBD()
 
                 MsgBox("O arquivo foi salvo com sucesso!", MsgBoxStyle.Information, "Aviso")
             Else
@@ -75,10 +86,10 @@ Module modGeral
             caminho = .txtCaminhoBD.Text
 
             Dim DBcon As FirebirdSql.Data.FirebirdClient.FbConnection
-            Dim DBdadosReader As FirebirdSql.Data.FirebirdClient.FbDataReader
+            Dim DBdadosReader As FirebirdSql.Data.FirebirdClient.FbDataReader = Nothing
             Dim DBSql As FirebirdSql.Data.FirebirdClient.FbCommand
 
-            Dim conexao As String = "User=SYSDBA;Password=masterkey;Database=" & caminho & ";Data Source=localhost;Port=3050;Dialect=3;"
+            Dim conexao As String = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminho & ";Data Source=localhost;Port=3050;Dialect=3;"
             DBcon = New FirebirdSql.Data.FirebirdClient.FbConnection(conexao)
 
             Try
@@ -88,25 +99,28 @@ Module modGeral
                 End
             End Try
 
-            DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from NOME_SENHA", DBcon)
-            DBdadosReader = DBSql.ExecuteReader
+            Try
+                ' Descending ACESSO gives TLMKT, TECNICO and FULL, the order the fields are read in.
+                DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from NOME_SENHA order by ACESSO desc", DBcon)
+                DBdadosReader = DBSql.ExecuteReader
 
-            If DBdadosReader.Read Then
-                .txtNomeTlmkt.Text = DBdadosReader.GetString(0)
-                .txtSenhaTlmkt.Text = DBdadosReader.GetString(1)
-                DBdadosReader.Read()
-                .txtNomeTec.Text = DBdadosReader.GetString(0)
-                .txtSenhaTec.Text = DBdadosReader.GetString(1)
-                DBdadosReader.Read()
-                .txtNomeFull.Text = DBdadosReader.GetString(0)
-                .txtSenhaFull.Text = DBdadosReader.GetString(1)
-                DBdadosReader.Read()
-            Else
-                MsgBox("Favor preencher os campos em branco.", MsgBoxStyle.Exclamation, "Erro")
-            End If
-
-            DBdadosReader.Close()
-            DBcon.Close()
+                If DBdadosReader.Read Then
+                    .txtNomeTlmkt.Text = DBdadosReader.GetString(0)
+                    .txtSenhaTlmkt.Text = DBdadosReader.GetString(1)
+                    DBdadosReader.Read()
+                    .txtNomeTec.Text = DBdadosReader.GetString(0)
+                    .txtSenhaTec.Text = DBdadosReader.GetString(1)
+                    DBdadosReader.Read()
+                    .txtNomeFull.Text = DBdadosReader.GetString(0)
+                    .txtSenhaFull.Text = DBdadosReader.GetString(1)
+                    DBdadosReader.Read()
+                Else
+                    MsgBox("Favor preencher os campos em branco.", MsgBoxStyle.Exclamation, "Erro")
+                End If
+            Finally
+                If DBdadosReader IsNot Nothing Then DBdadosReader.Close()
+                DBcon.Close()
+            End Try
         End With
     End Sub
 
@@ -116,59 +130,63 @@ Module modGeral
             caminho = .txtCaminhoBD.Text
 
             Dim DBcon As FirebirdSql.Data.FirebirdClient.FbConnection
-            Dim DBdadosReader As FirebirdSql.Data.FirebirdClient.FbDataReader
+            Dim DBdadosReader As FirebirdSql.Data.FirebirdClient.FbDataReader = Nothing
             Dim DBSql As FirebirdSql.Data.FirebirdClient.FbCommand
 
             'Primeiro verifica se o tem alguma informação na tabela
-            Dim conexao As String = "User=SYSDBA;Password=masterkey;Database=" & caminho & ";Data Source=localhost;Port=3050;Dialect=3;"
+            Dim conexao As String = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminho & ";Data Source=localhost;Port=3050;Dialect=3;"
             DBcon = New FirebirdSql.Data.FirebirdClient.FbConnection(conexao)
             DBcon.Open()
 
-            DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from NOME_SENHA", DBcon)
-            DBdadosReader = DBSql.ExecuteReader
-            'Se tabela for vazia, insere os logins preenchidos
-            If Not DBdadosReader.Read Then
-                Dim nome As String
-                Dim senha As String
-                Dim acesso As String
+            Try
+                DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from NOME_SENHA", DBcon)
+                DBdadosReader = DBSql.ExecuteReader
+                'Se tabela for vazia, insere os logins preenchidos
+                If Not DBdadosReader.Read Then
+                    Dim nome As String
+                    Dim senha As String
+                    Dim acesso As String
 
-                nome = .txtNomeTlmkt.Text
-                senha = .txtSenhaTlmkt.Text
-                acesso = "TLMKT"
+                    nome = .txtNomeTlmkt.Text
+                    senha = .txtSenhaTlmkt.Text
+                    acesso = "TLMKT"
 
-                DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("Insert into NOME_SENHA (NOME, SENHA, ACESSO) Values (@NOME, @SENHA, @ACESSO)", DBcon)
-                DBSql.Parameters.AddWithValue("@NOME", nome)
-                DBSql.Parameters.AddWithValue("@SENHA", senha)
-                DBSql.Parameters.AddWithValue("@ACESSO", acesso)
-                DBSql.ExecuteNonQuery()
+                    DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("Insert into NOME_SENHA (NOME, SENHA, ACESSO) Values (@NOME, @SENHA, @ACESSO)", DBcon)
+                    DBSql.Parameters.AddWithValue("@NOME", nome)
+                    DBSql.Parameters.AddWithValue("@SENHA", senha)
+                    DBSql.Parameters.AddWithValue("@ACESSO", acesso)
+                    DBSql.ExecuteNonQuery()
 
-                'tec
-                nome = .txtNomeTec.Text
-                senha = .txtSenhaTec.Text
-                acesso = "TECNICO"
+                    'tec
+                    nome = .txtNomeTec.Text
+                    senha = .txtSenhaTec.Text
+                    acesso = "TECNICO"
 
-                DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("Insert into NOME_SENHA (NOME, SENHA, ACESSO) Values (@NOME, @SENHA, @ACESSO)", DBcon)
-                DBSql.Parameters.AddWithValue("@NOME", nome)
-                DBSql.Parameters.AddWithValue("@SENHA", senha)
-                DBSql.Parameters.AddWithValue("@ACESSO", acesso)
-                DBSql.ExecuteNonQuery()
+                    DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("Insert into NOME_SENHA (NOME, SENHA, ACESSO) Values (@NOME, @SENHA, @ACESSO)", DBcon)
+                    DBSql.Parameters.AddWithValue("@NOME", nome)
+                    DBSql.Parameters.AddWithValue("@SENHA", senha)
+                    DBSql.Parameters.AddWithValue("@ACESSO", acesso)
+                    DBSql.ExecuteNonQuery()
 
-                'full 
-                nome = .txtNomeFull.Text
-                senha = .txtSenhaFull.Text
-                acesso = "FULL"
+                    'full 
+                    nome = .txtNomeFull.Text
+                    senha = .txtSenhaFull.Text
+                    acesso = "FULL"
 
-                DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("Insert into NOME_SENHA (NOME, SENHA, ACESSO) Values (@NOME, @SENHA, @ACESSO)", DBcon)
-                DBSql.Parameters.AddWithValue("@NOME", nome)
-                DBSql.Parameters.AddWithValue("@SENHA", senha)
-                DBSql.Parameters.AddWithValue("@ACESSO", acesso)
-                DBSql.ExecuteNonQuery()
+                    DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("Insert into NOME_SENHA (NOME, SENHA, ACESSO) Values (@NOME, @SENHA, @ACESSO)", DBcon)
+                    DBSql.Parameters.AddWithValue("@NOME", nome)
+                    DBSql.Parameters.AddWithValue("@SENHA", senha)
+                    DBSql.Parameters.AddWithValue("@ACESSO", acesso)
+                    DBSql.ExecuteNonQuery()
+                    DBcon.Close()
+                Else
+                    'se o BD já possuir logins armazenados
+                    UpdateLogin()
+                End If
+            Finally
+                If DBdadosReader IsNot Nothing Then DBdadosReader.Close()
                 DBcon.Close()
-            Else
-                'se o BD já possuir logins armazenados
-                UpdateLogin()
-            End If
-            DBcon.Close()
+            End Try
         End With
     End Sub
 
@@ -185,7 +203,7 @@ Module modGeral
             Dim DBcon As FirebirdSql.Data.FirebirdClient.FbConnection
             Dim DBSql As FirebirdSql.Data.FirebirdClient.FbCommand
 
-            Dim conexao As String = "User=SYSDBA;Password=masterkey;Database=" & caminho & ";Data Source=localhost;Port=3050;Dialect=3;"
+            Dim conexao As String = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminho & ";Data Source=localhost;Port=3050;Dialect=3;"
             DBcon = New FirebirdSql.Data.FirebirdClient.FbConnection(conexao)
 
             DBcon.Open()
@@ -207,7 +225,9 @@ Module modGeral
                 Try
                     DBSql.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    ' The caller reports the failure instead of its success message.
+                    DBcon.Close()
+                    Throw
                 End Try
             End If
 
@@ -223,7 +243,9 @@ Module modGeral
                 Try
                     DBSql.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    ' The caller reports the failure instead of its success message.
+                    DBcon.Close()
+                    Throw
                 End Try
             End If
 
@@ -240,7 +262,9 @@ Module modGeral
                 Try
                     DBSql.ExecuteNonQuery()
                 Catch ex As Exception
-
+                    ' The caller reports the failure instead of its success message.
+                    DBcon.Close()
+                    Throw
                 End Try
             End If
             DBcon.Close()

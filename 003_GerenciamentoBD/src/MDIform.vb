@@ -24,20 +24,18 @@ Dim bdAtual As String
 
                     ' The shared ConexaoOga is replaced with a connection to the newly chosen
                     ' file.
-                    ConexaoOga = New FirebirdSql.Data.FirebirdClient.FbConnection("user=sysdba;password=masterkey;character set=NONE;data source=localhost;database=" & sfd.FileName)
+                    ConexaoOga = New FirebirdSql.Data.FirebirdClient.FbConnection("user=" & UsuarioBD & ";password=" & SenhaBD & ";character set=NONE;data source=localhost;database=" & sfd.FileName)
                     FirebirdSql.Data.FirebirdClient.FbConnection.CreateDatabase(ConexaoOga.ConnectionString)
                     ConexaoOga.Open()
                     MessageBox.Show("Base de dados criada com sucesso.")
                     ' The backup runs only after CreateDatabase and Open both succeed; an
                     ' exception before this point skips it.
                     criarBackup(sfd.FileName)
+                    ' Only a database that was created and opened becomes the one in use.
+                    carregarBD(sfd.FileName)
 
                 Catch ex As Exception
                     MessageBox.Show("Base de dados não foi criada." + vbCrLf + "Erro: " & ex.Message, "Beta QA Manager", MessageBoxButtons.OK)
-                Finally
-                    ' Finally runs whether or not creation succeeded, so carregarBD always
-                    ' receives the chosen path, even after CreateDatabase or Open threw.
-                    carregarBD(sfd.FileName)
                 End Try
             End If
         End With
@@ -77,8 +75,8 @@ Dim bdAtual As String
 
     Private Sub criarBackup(ByVal caminhoBD As String)
         Dim series As New FirebirdSql.Data.FirebirdClient.FbBackupManager()
-        Dim username As String = "SYSDBA"
-        Dim password As String = "masterkey"
+        Dim username As String = UsuarioBD
+        Dim password As String = SenhaBD
         Dim dataSource As String = "localhost"
 
         series.ConnectionString = ("User=" + (username + (";Password=" + (password + (";Database=" + (caminhoBD + (";DataSource=" + (dataSource + ";")))))))) & "Character Set=" & "NONE" & ";"

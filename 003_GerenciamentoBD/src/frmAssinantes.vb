@@ -130,7 +130,7 @@ L0:
         Dim linhaSQL As String
         Dim myConnection As FbConnection
         Dim mySqlCommand As FbCommand
-        Dim myReader As FbDataReader
+        Dim myReader As FbDataReader = Nothing
         Dim ID As String
         Dim PFPJ As String
 
@@ -144,60 +144,63 @@ L0:
             'LIMPA A LISTAGEM DO GRID
             .DataGrid.Rows.Clear()
             'monta uma string com as configurações de acordo com o caminho do bd informado
-            linhaSQL = "User=SYSDBA;Password=masterkey;Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            linhaSQL = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
             'cria uma nova conexão
             myConnection = New FbConnection(linhaSQL)
 
-            ' The connection is opened per call and closed at the end. No connection is kept
-            ' between calls.
-            myConnection.Open()
-            ' "select *" means every GetString index below depends on the physical column order of
-            ' ASSINANTES. Adding or reordering table columns shifts them.
-            mySqlCommand = New FbCommand("select * from ASSINANTES ORDER BY ID_RECEPTOR", myConnection)
+            Try
+                ' The connection is opened per call and closed at the end, even after a failure. No
+                ' connection is kept between calls.
+                myConnection.Open()
+                ' "select *" means every GetString index below depends on the physical column order
+                ' of ASSINANTES. Adding or reordering table columns shifts them.
+                mySqlCommand = New FbCommand("select * from ASSINANTES ORDER BY ID_RECEPTOR", myConnection)
 
-            myReader = mySqlCommand.ExecuteReader()
-            While myReader.Read()
-                'verifica se existe alguma linha com ID = 0 e ignora estas linhas
-                If myReader.GetString(0) <> "" And myReader.GetString(0) <> "0" Then
-                    ' Only rows whose first column is neither empty nor "0" get this far. Rows
-                    ' with ID 0 never appear in the grid.
-                    ID = myReader.GetString(0)
-                    nome = myReader.GetString(1)
-                    ' Reader column 20 goes to grid column 2 (F/J). The reader index and the grid
-                    ' position differ for this field.
-                    PFPJ = myReader.GetString(20)
-                    Rg = myReader.GetString(2)
-                    cpf = myReader.GetString(3)
-                    ' Reader columns 4 and 5 are not shown. Address fields start at reader column
-                    ' 6.
-                    Endereco = myReader.GetString(6)
-                    Numero = myReader.GetString(7)
-                    Complemento = myReader.GetString(8)
-                    Bairro = myReader.GetString(9)
-                    Cidade = myReader.GetString(10)
-                    Estado = myReader.GetString(11)
-                    cep = myReader.GetString(12)
-                    Telefone = myReader.GetString(13)
-                    Fax = myReader.GetString(14)
-                    Celular = myReader.GetString(15)
-                    ' Reader columns 16 to 18 are skipped. Observações is reader column 19 and
-                    ' grid column 15.
-                    Observacoes = myReader.GetString(19)
+                myReader = mySqlCommand.ExecuteReader()
+                While myReader.Read()
+                    'verifica se existe alguma linha com ID = 0 e ignora estas linhas
+                    If myReader.GetString(0) <> "" And myReader.GetString(0) <> "0" Then
+                        ' Only rows whose first column is neither empty nor "0" get this far. Rows
+                        ' with ID 0 never appear in the grid.
+                        ID = myReader.GetString(0)
+                        nome = myReader.GetString(1)
+                        ' Reader column 20 goes to grid column 2 (F/J). The reader index and the
+                        ' grid position differ for this field.
+                        PFPJ = myReader.GetString(20)
+                        Rg = myReader.GetString(2)
+                        cpf = myReader.GetString(3)
+                        ' Reader columns 4 and 5 are not shown. Address fields start at reader
+                        ' column 6.
+                        Endereco = myReader.GetString(6)
+                        Numero = myReader.GetString(7)
+                        Complemento = myReader.GetString(8)
+                        Bairro = myReader.GetString(9)
+                        Cidade = myReader.GetString(10)
+                        Estado = myReader.GetString(11)
+                        cep = myReader.GetString(12)
+                        Telefone = myReader.GetString(13)
+                        Fax = myReader.GetString(14)
+                        Celular = myReader.GetString(15)
+                        ' Reader columns 16 to 18 are skipped. Observações is reader column 19 and
+                        ' grid column 15.
+                        Observacoes = myReader.GetString(19)
 
-                    'EXIBE EM GRAFICAMENTE COM OS DADOS DO BANCO
-                    .DataGrid.Rows.Insert(i, ID, nome, PFPJ, Rg, cpf, Endereco, Numero, Complemento, Bairro, Cidade, Estado, cep, Telefone, Fax, Celular, Observacoes)
-                    ' Lets the window repaint during a long load. Clicks and key presses can also
-                    ' be processed while the grid is only partly filled.
+                        'EXIBE EM GRAFICAMENTE COM OS DADOS DO BANCO
+                        .DataGrid.Rows.Insert(i, ID, nome, PFPJ, Rg, cpf, Endereco, Numero, Complemento, Bairro, Cidade, Estado, cep, Telefone, Fax, Celular, Observacoes)
+                        ' Lets the window repaint during a long load. Clicks and key presses can
+                        ' also be processed while the grid is only partly filled.
+                        Application.DoEvents()
+                        i += 1
+                    End If
                     Application.DoEvents()
-                    i += 1
-                End If
-                Application.DoEvents()
-            End While
-
-            ' Reached only if no exception was thrown. An earlier failure leaves the reader and
-            ' connection open.
-            myReader.Close()
-            myConnection.Close()
+                End While
+            Catch ex As Exception
+                ' A failed read is reported, and the grid keeps the rows read before it.
+                MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+            Finally
+                If myReader IsNot Nothing Then myReader.Close()
+                myConnection.Close()
+            End Try
 
         End With
 
@@ -466,14 +469,14 @@ L0:
 
         With Me
             'monta uma string com as configurações de acordo com o caminho do bd informado
-            sqlString = "User=SYSDBA;Password=masterkey;Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            sqlString = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
             'cria uma nova conexão
             myConnection = New FbConnection(sqlString)
             'abre a conexão
             myConnection.Open()
 
-            ' Failures here are caught without any message. The connection is still closed
-            ' afterwards.
+            ' Failures here are reported and the row is left as it was. The connection is still
+            ' closed afterwards.
             Try
                 ' With FullRowSelect and MultiSelect off, the current row is normally the selected
                 ' one. If it is not selected, nothing is written.
@@ -508,9 +511,8 @@ L0:
                     Else
                         ' A blank name keeps the stored name from the grid.
                         nome = .DataGrid.Item(1, .DataGrid.CurrentRow.Index).Value
-                        ' The box shows the fallback wrapped in single quotes. The database
-                        ' receives it without the quotes.
-                        .txtNome.Text = "'" & .DataGrid.Item(1, .DataGrid.CurrentRow.Index).Value & "'"
+                        ' The box shows it as stored.
+                        .txtNome.Text = .DataGrid.Item(1, .DataGrid.CurrentRow.Index).Value
                     End If
 
                     'Verifica false de campos obrigatorios, se vazios
@@ -527,19 +529,19 @@ L0:
                     If Trim(Rg) <> "" Then
                         Rg = .txtRG.Text
                     Else
-                        ' A blank RG is stored as "-" instead of an empty string. The box shows
-                        ' '-' in quotes.
+                        ' A blank RG is stored as "-" instead of an empty string, and the box
+                        ' shows it as stored.
                         Rg = "-"
-                        .txtRG.Text = "'-'"
+                        .txtRG.Text = "-"
                     End If
 
                     'Verifica false de campos obrigatorios, se vazios
                     If Trim(cpf) <> "" Then
                         cpf = .txtCPFCNPJ.Text
                     Else
-                        ' A blank CPF/CNPJ is stored as "-", with the same quoted display as RG.
+                        ' A blank CPF/CNPJ is stored as "-", and shown as RG is.
                         cpf = "-"
-                        .txtCPFCNPJ.Text = "'-'"
+                        .txtCPFCNPJ.Text = "-"
                     End If
 
                     'Verifica false de campos obrigatorios, se vazios
@@ -679,14 +681,14 @@ L0:
 
                     'executa o comando que atualiza os dados
                     Try
-                        ' An FbException is caught here and not shown, so a rejected update looks
-                        ' the same as a successful one.
+                        ' A rejected update is reported with the database's message.
                         mySqlCommand.ExecuteNonQuery()
                     Catch ex As FbException
                         Dim erroSQL As String
 
                         'devolve o erro sql exibido na mensagem abaixo
                         erroSQL = ex.Message.ToString()
+                        MsgBox("Os dados não foram salvos." & vbCrLf & "Erro: " & erroSQL, MsgBoxStyle.Exclamation, "Falha no BD.")
                     End Try
                     Application.DoEvents()
                 End If
@@ -696,6 +698,7 @@ L0:
 
                 'devolve o erro vb exibido na mensagem abaixo
                 ErroVB = ex.Message.ToString()
+                MsgBox("Os dados não foram salvos." & vbCrLf & "Erro: " & ErroVB, MsgBoxStyle.Exclamation, "Falha no BD.")
             End Try
             ' Runs after both catches, so the connection opened above is closed on every path that
             ' got past Open.
@@ -979,7 +982,7 @@ erro_nav:
         Dim linhaSQL As String
         Dim myConnection As FbConnection
         Dim mySqlCommand As FbCommand
-        Dim myReader As FbDataReader
+        Dim myReader As FbDataReader = Nothing
         Dim ID As String
         Dim PFPJ As String
         Dim consulta As String
@@ -991,7 +994,7 @@ erro_nav:
             'Limpa os resultados da grade
             .DataGrid.Rows.Clear()
             'monta uma string com as configurações de acordo com o caminho do bd informado
-            linhaSQL = "User=SYSDBA;Password=masterkey;Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            linhaSQL = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
             'cria uma nova conexão
             myConnection = New FbConnection(linhaSQL)
 
@@ -1069,11 +1072,11 @@ erro_nav:
                 .txtFax.Text = .DataGrid.Item(13, 0).Value
                 .txtCelular.Text = .DataGrid.Item(14, 0).Value
                 .txtObservacoes.Text = .DataGrid.Item(15, 0).Value
-                ' Closing happens inside the Try, after row 0 has been shown. It is only reached
-                ' when at least one row was found.
-                myReader.Close()
-                myConnection.Close()
             Catch ex As Exception
+            Finally
+                ' Closed whether or not a row was found.
+                If myReader IsNot Nothing Then myReader.Close()
+                myConnection.Close()
             End Try
         End With
     End Sub

@@ -44,32 +44,37 @@ L0:
             i = 0
 
             Dim sqlComand As FirebirdSql.Data.FirebirdClient.FbCommand
-            Dim sqlLeitor As FirebirdSql.Data.FirebirdClient.FbDataReader
+            Dim sqlLeitor As FirebirdSql.Data.FirebirdClient.FbDataReader = Nothing
             Dim FdbConect As FirebirdSql.Data.FirebirdClient.FbConnection
 
             ' MÓDULO DE CONECXÃO
-            Dim ConecxaoComSeg As String = "User=SYSDBA;Password=masterkey;Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            Dim ConecxaoComSeg As String = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
 
             FdbConect = New FirebirdSql.Data.FirebirdClient.FbConnection(ConecxaoComSeg)
-            FdbConect.Open()
+            Try
+                FdbConect.Open()
 
-            'leitura dos itens do ComboGrupos
-            sqlComand = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from GRUPOS ORDER BY GRUPO", FdbConect)
-            sqlLeitor = sqlComand.ExecuteReader
+                'leitura dos itens do ComboGrupos
+                sqlComand = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from GRUPOS ORDER BY GRUPO", FdbConect)
+                sqlLeitor = sqlComand.ExecuteReader
 
-            Do While sqlLeitor.Read
+                Do While sqlLeitor.Read
 
-                ' The second column of GRUPOS is the text shown in the combo.
-                .ComboGrupos.Items.Add(sqlLeitor.GetString(1))
-                grupos.Add(sqlLeitor.GetString(0))
-                Application.DoEvents()
+                    ' The second column of GRUPOS is the text shown in the combo.
+                    .ComboGrupos.Items.Add(sqlLeitor.GetString(1))
+                    grupos.Add(sqlLeitor.GetString(0))
+                    Application.DoEvents()
 
-                i = i + 1
+                    i = i + 1
 
-            Loop
-
-            sqlLeitor.Close()
-            FdbConect.Close()
+                Loop
+            Catch ex As Exception
+                ' A failed read is reported, and the combo keeps the groups read before it.
+                MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+            Finally
+                If sqlLeitor IsNot Nothing Then sqlLeitor.Close()
+                FdbConect.Close()
+            End Try
         End With
     End Sub
 
@@ -99,79 +104,85 @@ L0:
             Dim SqlLeitorP As FirebirdSql.Data.FirebirdClient.FbDataReader
 
             ' MÓDULO DE CONECXÃO
-            Dim ConecxaoComSeg As String = "User=SYSDBA;Password=masterkey;Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            Dim ConecxaoComSeg As String = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
 
             FdbConect = New FirebirdSql.Data.FirebirdClient.FbConnection(ConecxaoComSeg)
             FdbConect.Open()
 
-            ' LISTA DE TODOS OS IDs
-            sqlComand = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from ASSINANTES ORDER BY ID_RECEPTOR", FdbConect)
-            sqlLeitor = sqlComand.ExecuteReader
-
-            SqlComando = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from GRP_X_RCP ORDER BY GRUPO", FdbConect)
-            ' Both readers stay open on the same connection until their loops finish.
-            SqlLeitorP = SqlComando.ExecuteReader
-
+            ' The connection is closed even when a query fails.
             Try
+                ' LISTA DE TODOS OS IDs
+                sqlComand = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from ASSINANTES ORDER BY ID_RECEPTOR", FdbConect)
+                sqlLeitor = sqlComand.ExecuteReader
 
-                Do While sqlLeitor.Read
+                SqlComando = New FirebirdSql.Data.FirebirdClient.FbCommand("select * from GRP_X_RCP ORDER BY GRUPO", FdbConect)
+                ' Both readers stay open on the same connection until their loops finish.
+                SqlLeitorP = SqlComando.ExecuteReader
 
-                    ' The first column of ASSINANTES is taken as the receiver ID and is the text
-                    ' matched and saved later.
-                    .chkListID.Items.Add(sqlLeitor.GetString(0))
-                    ' Items are appended in order, so i is always the index of the item just
-                    ' added.
-                    .chkListID.SetItemCheckState(i, CheckState.Unchecked)
-                    Application.DoEvents()
+                Try
 
-                    i = i + 1
+                    Do While sqlLeitor.Read
 
-                Loop
+                        ' The first column of ASSINANTES is taken as the receiver ID and is the text
+                        ' matched and saved later.
+                        .chkListID.Items.Add(sqlLeitor.GetString(0))
+                        ' Items are appended in order, so i is always the index of the item just
+                        ' added.
+                        .chkListID.SetItemCheckState(i, CheckState.Unchecked)
+                        Application.DoEvents()
 
-            Catch ex As Exception
+                        i = i + 1
 
+                    Loop
+
+                Catch ex As Exception
+                    ' A failed read is reported, and the list keeps the receivers read before it.
+                    MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                End Try
+
+                sqlLeitor.Close()
+
+                i = 0
+
+                Try
+
+                    Do While SqlLeitorP.Read
+
+                        ' Column 0 of GRP_X_RCP is taken as the group and column 1 as the receiver
+                        ' ID. Both are compared as text.
+                        If SqlLeitorP.GetString(0) = grupo Then
+
+                            'procedimento para carregar os checkbox com os IDs cadastrados
+                            cont = 0
+                            ' Each membership row of the group scans the whole list, so the work
+                            ' grows as rows times items.
+                            Do While cont <= .chkListID.Items.Count - 1
+
+                                If .chkListID.Items.Item(cont).ToString = SqlLeitorP.GetString(1) Then
+
+                                    .chkListID.SetItemCheckState(cont, CheckState.Checked)
+                                    Application.DoEvents()
+
+                                    i = i + 1
+
+                                End If
+
+                                cont = cont + 1
+
+                            Loop
+
+                        End If
+
+                    Loop
+
+                Catch exc As Exception
+                    MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & exc.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                End Try
+
+                SqlLeitorP.Close()
+            Finally
+                FdbConect.Close()
             End Try
-
-            sqlLeitor.Close()
-
-            i = 0
-
-            Try
-
-                Do While SqlLeitorP.Read
-
-                    ' Column 0 of GRP_X_RCP is taken as the group and column 1 as the receiver ID.
-                    ' Both are compared as text.
-                    If SqlLeitorP.GetString(0) = grupo Then
-
-                        'procedimento para carregar os checkbox com os IDs cadastrados
-                        cont = 0
-                        ' Each membership row of the group scans the whole list, so the work grows
-                        ' as rows times items.
-                        Do While cont <= .chkListID.Items.Count - 1
-
-                            If .chkListID.Items.Item(cont).ToString = SqlLeitorP.GetString(1) Then
-
-                                .chkListID.SetItemCheckState(cont, CheckState.Checked)
-                                Application.DoEvents()
-
-                                i = i + 1
-
-                            End If
-
-                            cont = cont + 1
-
-                        Loop
-
-                    End If
-
-                Loop
-
-            Catch exc As Exception
-            End Try
-
-            SqlLeitorP.Close()
-            FdbConect.Close()
         End With
     End Sub
 
@@ -205,8 +216,9 @@ L0:
             .cmdSalvar.Enabled = False
             .cmdCancelar.Enabled = False
             .cmdEditar.Enabled = True
-            ' Checks are not reloaded here; they stay as edited.
             .chkListID.Enabled = False
+            ' The list is read again, so the edited checks give way to the stored ones.
+            Call ComboGrupos_SelectedIndexChanged(sender, e)
 
         End With
     End Sub
@@ -236,7 +248,7 @@ L0:
             Dim FdbConect As FirebirdSql.Data.FirebirdClient.FbConnection
 
             ' MÓDULO DE CONECXÃO
-            Dim ConecxaoComSeg As String = "User=SYSDBA;Password=masterkey;Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            Dim ConecxaoComSeg As String = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
 
             FdbConect = New FirebirdSql.Data.FirebirdClient.FbConnection(ConecxaoComSeg)
             FdbConect.Open()
@@ -251,8 +263,9 @@ L0:
                     Dim sqlB As String
 
                     ' Every listed receiver is written, not just those that changed. Checked ones
-                    ' are inserted and unchecked ones deleted. An FbException on one row is
-                    ' ignored and the loop moves on to the next.
+                    ' are inserted and unchecked ones deleted. A receiver already in the group is
+                    ' refused as a repeated key and skipped; any other failure ends the loop and
+                    ' is reported.
                     If .chkListID.GetItemCheckState(contador) = CheckState.Checked Then
 
                         'CASO O ID ESTEJA CHECK O PROGRAMA REALIZA A INCLUSÃO DO MESMO
@@ -267,6 +280,7 @@ L0:
 
 
                         Catch exF As FirebirdSql.Data.FirebirdClient.FbException
+                            If exF.ErrorCode <> 335544665 Then Throw
                         End Try
 
                     Else
@@ -283,6 +297,7 @@ L0:
                             sqlComand.ExecuteNonQuery()
 
                         Catch exFi As FirebirdSql.Data.FirebirdClient.FbException
+                            Throw
                         End Try
 
                     End If
@@ -292,6 +307,7 @@ L0:
                 Loop
 
             Catch ex As Exception
+                MsgBox("Os dados não foram salvos." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
             End Try
 
             FdbConect.Close()

@@ -74,39 +74,45 @@ ErrorHandler:
             .DataGrid.Rows.Clear()
 
             Dim stringdeconexao As String
-            stringdeconexao = "User=SYSDBA;Password=masterkey;" + _
+            stringdeconexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";" + _
             "Database=" & Me.caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
-            ' Each routine opens its own connection from caminhoBD and closes it before returning.
+            ' Each routine opens its own connection from caminhoBD and closes it before returning,
+            ' here even after a failure.
             Dim conexao As New FbConnection(stringdeconexao)
-            conexao.Open()
+            Dim DR As FbDataReader = Nothing
+            Try
+                conexao.Open()
 
-            Dim cmd As New FbCommand("select * from GRUPOS ORDER BY GRUPO", conexao)
+                Dim cmd As New FbCommand("select * from GRUPOS ORDER BY GRUPO", conexao)
 
-            Dim DR As FbDataReader
-            DR = cmd.ExecuteReader
+                DR = cmd.ExecuteReader
 
-            While DR.Read
+                While DR.Read
 
-                ' Rows whose first column is empty are skipped; i counts only inserted rows, so
-                ' the grid keeps the query's GRUPO order.
-                If DR.GetString(0) <> "" Then
+                    ' Rows whose first column is empty are skipped; i counts only inserted rows, so
+                    ' the grid keeps the query's GRUPO order.
+                    If DR.GetString(0) <> "" Then
 
-                    nCodigo = DR.GetString(0)
-                    sDescricao = DR.GetString(1)
+                        nCodigo = DR.GetString(0)
+                        sDescricao = DR.GetString(1)
 
-                    .DataGrid.Rows.Insert(i, nCodigo, sDescricao)
-                    ' DoEvents lets the form repaint while rows load; queued clicks can also run
-                    ' before the loop ends.
+                        .DataGrid.Rows.Insert(i, nCodigo, sDescricao)
+                        ' DoEvents lets the form repaint while rows load; queued clicks can also run
+                        ' before the loop ends.
+                        Application.DoEvents()
+                        i = i + 1
+
+                    End If
+
                     Application.DoEvents()
-                    i = i + 1
-
-                End If
-
-                Application.DoEvents()
-            End While
-
-            DR.Close()
-            conexao.Close()
+                End While
+            Catch ex As Exception
+                ' A failed read is reported, and the grid keeps the rows read before it.
+                MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+            Finally
+                If DR IsNot Nothing Then DR.Close()
+                conexao.Close()
+            End Try
         End With
 
     End Sub
@@ -180,10 +186,13 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub UpdateGrupos()
+    ''' <summary>
+    ''' True once the GRUPOS row is updated; only then do the group's members follow its number.
+    ''' </summary>
+    Private Function UpdateGrupos() As Boolean
 
         Dim stringdeconexao As String
-        stringdeconexao = "User=SYSDBA;Password=masterkey;" + _
+        stringdeconexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";" + _
         "Database=" & Me.caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
         Dim conexao As New FbConnection(stringdeconexao)
         conexao.Open()
@@ -192,7 +201,8 @@ ErrorHandler:
             Dim nome As String
             Dim numero As String
             Dim ant As String
-            Dim vazio As String = "'-'"
+            Dim vazio As String = "-"
+            Dim salvo As Boolean
             Try
 
                 ' Nothing is written unless the current row is also selected, and no message is
@@ -216,8 +226,7 @@ ErrorHandler:
                         numero = txtNumero.Text
                     End If
 
-                    ' A blank name is stored as "-", while the text box is set to the quoted form
-                    ' "'-'".
+                    ' A blank name is stored as "-", and the text box shows the same.
                     If Trim(nome) = "-" Or nome = "" Then
                         nome = "-"
                         txtNome.Text = vazio
@@ -232,10 +241,11 @@ ErrorHandler:
 
                     Try
                         cmd.ExecuteNonQuery()
+                        salvo = True
                     Catch ex As FbException
-                        ' A failed update only reads the message and drops it, so the reload then
-                        ' shows whatever is still stored.
-                        ex.Message.ToString()
+                        ' A failed update is reported, and the reload then shows whatever is still
+                        ' stored.
+                        MsgBox("O Grupo não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
                     End Try
                     Application.DoEvents()
 
@@ -247,14 +257,15 @@ ErrorHandler:
                 ex.Message.ToString()
             End Try
             conexao.Close()
+            Return salvo
         End With
 
-    End Sub
+    End Function
 
     Private Sub UpdateGRPRCP()
 
         Dim stringdeconexao As String
-        stringdeconexao = "User=SYSDBA;Password=masterkey;" + _
+        stringdeconexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";" + _
         "Database=" & Me.caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
         Dim conexao As New FbConnection(stringdeconexao)
         conexao.Open()
@@ -337,9 +348,9 @@ ErrorHandler:
                     .cmdCancelar.Enabled = False
                     ' Both updates read the old number from the grid's current row, so the grid
                     ' reload must come after both; reloading earlier would hand them the refreshed
-                    ' row instead of the group being renamed.
-                    UpdateGRPRCP()
-                    UpdateGrupos()
+                    ' row instead of the group being renamed. The members move only once the
+                    ' group itself is saved, so a number already in use leaves both as they were.
+                    If UpdateGrupos() Then UpdateGRPRCP()
                     PreencherGridGrupos()
                     .cmdEditar.Enabled = True
                     .cmdRemover.Enabled = True
@@ -437,7 +448,7 @@ ErrorHandler:
     Private Sub AdicionarGrupos()
 
         Dim stringdeconexao As String
-        stringdeconexao = "User=SYSDBA;Password=masterkey;" + _
+        stringdeconexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";" + _
         "Database=" & Me.caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
         Dim conexao As New FbConnection(stringdeconexao)
         conexao.Open()
@@ -461,10 +472,12 @@ ErrorHandler:
                 Try
                     cmd1.ExecuteNonQuery()
                 Catch ex As FbException
-                    ' Only this error code gets a message, worded as a duplicate number; any other
-                    ' insert failure passes silently.
+                    ' A repeated number gets its own message; any other insert failure is reported
+                    ' with the database's message.
                     If ex.ErrorCode = 335544665 Then
                         MsgBox("O número do Grupo já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
+                    Else
+                        MsgBox("O Grupo não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
                     End If
                 End Try
                 Application.DoEvents()
@@ -492,7 +505,7 @@ ErrorHandler:
     Private Sub RemoverGrupo()
 
         Dim stringdeconexao As String
-        stringdeconexao = "User=SYSDBA;Password=masterkey;" + _
+        stringdeconexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";" + _
         "Database=" & Me.caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
         Dim conexao As New FbConnection(stringdeconexao)
         conexao.Open()
@@ -536,7 +549,7 @@ ErrorHandler:
     Private Sub RemoverGRPRCP()
 
         Dim stringdeconexao As String
-        stringdeconexao = "User=SYSDBA;Password=masterkey;" + _
+        stringdeconexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";" + _
         "Database=" & Me.caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
         Dim conexao As New FbConnection(stringdeconexao)
         conexao.Open()

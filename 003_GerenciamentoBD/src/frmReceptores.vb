@@ -99,58 +99,63 @@ L0:
 
         Dim strStatusRCP As String
 
-        Dim leitor As FbDataReader
+        Dim leitor As FbDataReader = Nothing
 
         With Me
 
             .DataGrid.Rows.Clear()
 
-            strDadosDeConexao = "User=" & "SYSDBA" & ";Password=" & "masterkey" & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            strDadosDeConexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
             conexaoBD = New FbConnection(strDadosDeConexao)
-            conexaoBD.Open()
+            Try
+                conexaoBD.Open()
 
-            comando = New FbCommand("select * from RECEPTORES order by ID_RECEPTOR", conexaoBD)
-            leitor = comando.ExecuteReader()
+                comando = New FbCommand("select * from RECEPTORES order by ID_RECEPTOR", conexaoBD)
+                leitor = comando.ExecuteReader()
 
-            While leitor.Read()
+                While leitor.Read()
 
-                ' Rows whose ID is empty or "0" are not listed.
-                If ((leitor.GetString(0) <> "") And (leitor.GetString(0) <> "0")) Then
+                    ' Rows whose ID is empty or "0" are not listed.
+                    If ((leitor.GetString(0) <> "") And (leitor.GetString(0) <> "0")) Then
 
-                    IDRCP = leitor.GetString(0)
-                    partnum = leitor.GetString(2)
+                        IDRCP = leitor.GetString(0)
+                        partnum = leitor.GetString(2)
 
-                    ' The literal text "null" is treated like empty and shown as "-".
-                    If (leitor.GetString(3) <> "" And leitor.GetString(3) <> "null") Then
-                        strVersaoHW = leitor.GetString(3)
-                    Else
-                        strVersaoHW = "-"
+                        ' The literal text "null" is treated like empty and shown as "-".
+                        If (leitor.GetString(3) <> "" And leitor.GetString(3) <> "null") Then
+                            strVersaoHW = leitor.GetString(3)
+                        Else
+                            strVersaoHW = "-"
+                        End If
+
+                        If (leitor.GetString(4) <> "" And leitor.GetString(4) <> "null") Then
+                            strVersaoSW = leitor.GetString(4)
+                        Else
+                            strVersaoSW = "-"
+                        End If
+
+                        ' Status is read from column 7; columns 5 and 6 are not shown.
+                        strStatusRCP = leitor.GetString(7)
+
+                        ' Rows are inserted at increasing positions, so the grid keeps the ORDER BY
+                        ' ID_RECEPTOR order.
+                        .DataGrid.Rows.Insert(i, IDRCP, strStatusRCP, partnum, strVersaoHW, strVersaoSW)
+
+                        Application.DoEvents()
+                        i = i + 1
+
                     End If
-
-                    If (leitor.GetString(4) <> "" And leitor.GetString(4) <> "null") Then
-                        strVersaoSW = leitor.GetString(4)
-                    Else
-                        strVersaoSW = "-"
-                    End If
-
-                    ' Status is read from column 7; columns 5 and 6 are not shown.
-                    strStatusRCP = leitor.GetString(7)
-
-                    ' Rows are inserted at increasing positions, so the grid keeps the ORDER BY
-                    ' ID_RECEPTOR order.
-                    .DataGrid.Rows.Insert(i, IDRCP, strStatusRCP, partnum, strVersaoHW, strVersaoSW)
 
                     Application.DoEvents()
-                    i = i + 1
 
-                End If
-
-                Application.DoEvents()
-
-            End While
-
-            leitor.Close()
-            conexaoBD.Close()
+                End While
+            Catch ex As Exception
+                ' A failed read is reported, and the grid keeps the rows read before it.
+                MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+            Finally
+                If leitor IsNot Nothing Then leitor.Close()
+                conexaoBD.Close()
+            End Try
 
         End With
 
@@ -272,7 +277,7 @@ L0:
 
         With Me
 
-            strDadosDeConexao = "User=" & "SYSDBA" & ";Password=" & "masterkey" & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            strDadosDeConexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
 
             conexaoBD = New FbConnection(strDadosDeConexao)
             conexaoBD.Open()
@@ -331,12 +336,15 @@ L0:
                     comando.Parameters.AddWithValue("@VersaoSW", strSWVer)
                     comando.Parameters.AddWithValue("@Status", strStatRCP)
                     comando.Parameters.AddWithValue("@IDGrid", strIDRCPGRID)
-                    ' Each statement's error is caught and dropped, so one failing statement does
-                    ' not stop the ones after it.
+                    ' The inserts' errors are caught and dropped, so a receptor that already has
+                    ' its rows keeps them.
                     Try
                         comando.ExecuteNonQuery()
                     Catch ExcecaoDesignExterior
-                        ExcecaoDesignExterior.Message.ToString()
+                        ' A receptor that could not be updated keeps its other rows as they were.
+                        MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignExterior.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        conexaoBD.Close()
+                        Exit Sub
                     End Try
 
                     'Inserting in Assinante
@@ -371,7 +379,10 @@ L0:
                     Try
                         comando.ExecuteNonQuery()
                     Catch ExcecaoDesignExterior
-                        ExcecaoDesignExterior.Message.ToString()
+                        ' A receptor that could not be updated keeps its other rows as they were.
+                        MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignExterior.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        conexaoBD.Close()
+                        Exit Sub
                     End Try
 
                     'Delete in Mensagens
@@ -441,7 +452,7 @@ L0:
 
         With Me
 
-            strDadosDeConexao = "User=" & "SYSDBA" & ";Password=" & "masterkey" & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            strDadosDeConexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
 
             conexaoBD = New FbConnection(strDadosDeConexao)
             conexaoBD.Open()
@@ -470,6 +481,13 @@ L0:
                     strSWVer = Me.txtVersaoSW.Text
                 End If
 
+                ' EMM.bin holds the ID in two bytes, and a refused program sets bit 15 of it.
+                If Val(strIDRCP) > 32767 Then
+                    MsgBox("O número do ID deve ser no máximo 32767.", MsgBoxStyle.Information, "Info")
+                    conexaoBD.Close()
+                    Exit Sub
+                End If
+
                 ' A live receptor gets its RECEPTORES row plus a placeholder subscriber and a
                 ' package '0' authorization, so it appears in EMM.bin.
                 If Me.cmbStatus.Text = "VIVO" Then
@@ -483,13 +501,15 @@ L0:
                     Try
                         comando.ExecuteNonQuery()
                     Catch ExcecaoDesignReceptor
-                        ' Only a failure with this ErrorCode is reported, as an ID already in use,
-                        ' and nothing more is written. Other insert errors pass silently.
+                        ' An ID already in use has its own message; any other failure is reported
+                        ' with the database's message. Either way nothing more is written.
                         If (ExcecaoDesignReceptor.ErrorCode = 335544665) Then
                             MsgBox("O número do ID já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
-                            conexaoBD.Close()
-                            Exit Sub
+                        Else
+                            MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignReceptor.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
                         End If
+                        conexaoBD.Close()
+                        Exit Sub
                     End Try
 
                     'Inserting in Assinante
@@ -524,7 +544,11 @@ L0:
                     Try
                         comando.ExecuteNonQuery()
                     Catch ExcecaoDesignReceptor
-                        ExcecaoDesignReceptor.Message.ToString()
+                        If (ExcecaoDesignReceptor.ErrorCode = 335544665) Then
+                            MsgBox("O número do ID já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
+                        Else
+                            MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignReceptor.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        End If
                     End Try
 
                 End If
@@ -635,7 +659,7 @@ L0:
         ' Only slots 0 to 79 are used. j is reset after each record, so the array holds one
         ' receptor at a time.
         Dim TotalGrid(80) As Object
-        Dim leitorAut As FbDataReader
+        Dim leitorAut As FbDataReader = Nothing
 
         With Me
 
@@ -658,100 +682,103 @@ L0:
             ' current rows.
             ByteArq = New System.IO.FileStream("C:\Netprog\EMM.bin", IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.ReadWrite)
 
-            strDadosDeConexao = "User=" & "SYSDBA" & ";Password=" & "masterkey" & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
+            strDadosDeConexao = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;"
 
             conexaoBD = New FbConnection(strDadosDeConexao)
-            conexaoBD.Open()
+            ' The file and the connection are closed even when the reading fails.
+            Try
+                conexaoBD.Open()
 
-            comandoAut = New FbCommand("SELECT * FROM AUTORIZACOES ORDER BY ID_RECEPTOR", conexaoBD)
+                comandoAut = New FbCommand("SELECT * FROM AUTORIZACOES ORDER BY ID_RECEPTOR", conexaoBD)
 
-            leitorAut = comandoAut.ExecuteReader()
+                leitorAut = comandoAut.ExecuteReader()
 
-            i = 0
-            j = 0
+                i = 0
+                j = 0
 
-            ' The reader only moves forward, and the count must be written before any record, so
-            ' this first pass only counts rows. The query then runs a second time to write them.
-            While leitorAut.Read()
-                i = i + 1
-
-                Application.DoEvents()
-            End While
-
-            numTotalIDs = i
-
-            Call NumeroDeReceptores(numTotalIDs)
-
-            ByteArq.WriteByte(ByteEmm(0)) 'Byte mais significativo do número de receptores
-            ByteArq.WriteByte(ByteEmm(1)) 'Byte menos significativo do número de receptores
-
-            leitorAut.Close()
-
-            ' This second run must return the same rows as the counting pass. If a row is added or
-            ' removed in between, the header count no longer matches the number of records.
-            leitorAut = comandoAut.ExecuteReader() 'leio com data reader
-
-            While leitorAut.Read()
-
-                ReceptorID = leitorAut.GetString(0) 'ID do Receptor
-                ' Columns 3 to 82 inclusive are the 80 program columns. Columns 1 and 2 are
-                ' skipped.
-                i = 3
-
-                Do
-                    TotalGrid(j) = leitorAut.GetString(i)
-                    Select Case TotalGrid(j)
-                        Case "S"
-                            TotalGrid(j) = ReceptorID
-                        Case "N"
-                            ' "N" keeps the ID but sets bit 15. ID 300 (&H12C) becomes 33068
-                            ' (&H812C) and is written as 81 2C, while "S" gives 01 2C.
-                            TotalGrid(j) = ReceptorID Or 32768
-                        Case Else
-                            ' Any value other than "S" or "N", including empty, is written as 00
-                            ' 00.
-                            TotalGrid(j) = 0
-                    End Select
-                    j = j + 1
-                    Application.DoEvents()
+                ' The reader only moves forward, and the count must be written before any record, so
+                ' this first pass only counts rows. The query then runs a second time to write them.
+                While leitorAut.Read()
                     i = i + 1
-                Loop Until (i > 82)
 
-                Application.DoEvents()
+                    Application.DoEvents()
+                End While
 
-                ' Hex converts the text ID as a number, so a non-numeric ID cannot be encoded
-                ' here.
-                Call IDdosReceptores(ReceptorID) 'Prepara os bytes da IDReceptor para o arquivo
+                numTotalIDs = i
 
-                ByteArq.WriteByte(ByteEmm(2))
-                ByteArq.WriteByte(ByteEmm(3))
+                Call NumeroDeReceptores(numTotalIDs)
 
-                j = 0
+                ByteArq.WriteByte(ByteEmm(0)) 'Byte mais significativo do número de receptores
+                ByteArq.WriteByte(ByteEmm(1)) 'Byte menos significativo do número de receptores
 
-                Do
-                    Call TrataStatusPrograma(TotalGrid(j))
+                leitorAut.Close()
 
-                    ByteArq.WriteByte(ByteEmm(4))
-                    ByteArq.WriteByte(ByteEmm(5))
+                ' This second run must return the same rows as the counting pass. If a row is added
+                ' or removed in between, the header count no longer matches the number of records.
+                leitorAut = comandoAut.ExecuteReader() 'leio com data reader
 
-                    j = j + 1
+                While leitorAut.Read()
 
-                Loop Until j > 79
+                    ReceptorID = leitorAut.GetString(0) 'ID do Receptor
+                    ' Columns 3 to 82 inclusive are the 80 program columns. Columns 1 and 2 are
+                    ' skipped.
+                    i = 3
 
-                j = 0
+                    Do
+                        TotalGrid(j) = leitorAut.GetString(i)
+                        Select Case TotalGrid(j)
+                            Case "S"
+                                TotalGrid(j) = ReceptorID
+                            Case "N"
+                                ' "N" keeps the ID but sets bit 15. ID 300 (&H12C) becomes 33068
+                                ' (&H812C) and is written as 81 2C, while "S" gives 01 2C.
+                                TotalGrid(j) = ReceptorID Or 32768
+                            Case Else
+                                ' Any value other than "S" or "N", including empty, is written as 00
+                                ' 00.
+                                TotalGrid(j) = 0
+                        End Select
+                        j = j + 1
+                        Application.DoEvents()
+                        i = i + 1
+                    Loop Until (i > 82)
 
-                Application.DoEvents()
+                    Application.DoEvents()
 
-                ReceptorID = ""
+                    ' Hex converts the text ID as a number, so a non-numeric ID cannot be encoded
+                    ' here.
+                    Call IDdosReceptores(ReceptorID) 'Prepara os bytes da IDReceptor para o arquivo
 
-                ByteArq.WriteByte(0)
-                ByteArq.WriteByte(&H53)
+                    ByteArq.WriteByte(ByteEmm(2))
+                    ByteArq.WriteByte(ByteEmm(3))
 
-            End While
+                    j = 0
 
-            ByteArq.Close()
-            leitorAut.Close()
-            conexaoBD.Close()
+                    Do
+                        Call TrataStatusPrograma(TotalGrid(j))
+
+                        ByteArq.WriteByte(ByteEmm(4))
+                        ByteArq.WriteByte(ByteEmm(5))
+
+                        j = j + 1
+
+                    Loop Until j > 79
+
+                    j = 0
+
+                    Application.DoEvents()
+
+                    ReceptorID = ""
+
+                    ByteArq.WriteByte(0)
+                    ByteArq.WriteByte(&H53)
+
+                End While
+            Finally
+                ByteArq.Close()
+                If leitorAut IsNot Nothing Then leitorAut.Close()
+                conexaoBD.Close()
+            End Try
 
         End With
     End Sub

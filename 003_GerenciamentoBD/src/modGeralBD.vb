@@ -10,6 +10,9 @@ Module modGeralBD
     Public pathprogramafiles As String = "C:"
     Public bdAnexada As Boolean
     Public ConexaoOga As FirebirdSql.Data.FirebirdClient.FbConnection
+    ''' <summary>The server's login, from the appSettings of GerenciamentoBD.exe.config.</summary>
+    Public ReadOnly UsuarioBD As String = System.Configuration.ConfigurationManager.AppSettings("UsuarioBD")
+    Public ReadOnly SenhaBD As String = System.Configuration.ConfigurationManager.AppSettings("SenhaBD")
 
     ''' <summary>
     ''' Looks the typed user and password up in NOME_SENHA of the database named in ConfigBD.ini.
@@ -19,7 +22,7 @@ Module modGeralBD
         With frmLogin
             If System.IO.File.Exists("C:\Config\ConfigBD.ini") = True Then
                 Dim caminhoBD As String = LeArquivoINI("C:\Config\ConfigBD.ini", "BD", "Caminho", "C:\RalviTor\Ralvitor.FDB")
-                Dim conexao As New FirebirdSql.Data.FirebirdClient.FbConnection("User=SYSDBA;Password=masterkey;Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;")
+                Dim conexao As New FirebirdSql.Data.FirebirdClient.FbConnection("User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";Data Source=localhost;Port=3050;Dialect=3;")
                 conexao.Open()
 
                 Dim comando As New FirebirdSql.Data.FirebirdClient.FbCommand("select * from NOME_SENHA where NOME = @NOME and SENHA = @SENHA", conexao)
