@@ -12,7 +12,7 @@ setup() {
         apt-get update -q
         DEBIAN_FRONTEND=noninteractive apt-get install -y -q mono-complete xvfb xauth gcc firebird3.0-server firebird3.0-utils
     fi
-    # The server on localhost:3050 with SYSDBA / masterkey, as every connection string names them.
+    # The server on localhost:3050 with SYSDBA / masterkey, the login of 002_ConfigBD/src/App.config.
     resposta=$(echo "select 1 from rdb\$database;" | isql-fb -user SYSDBA -password masterkey -q localhost:employee 2>&1 || true)
     if [[ $resposta != *"I/O error"* ]]; then
         service firebird3.0 stop >/dev/null 2>&1 || true

@@ -242,7 +242,7 @@ ErrorHandler:
                     Try
                         cmd.ExecuteNonQuery()
                         salvo = True
-                    Catch ex As FbException
+                    Catch ex As Exception
                         ' A failed update is reported, and the reload then shows whatever is still
                         ' stored.
                         MsgBox("O Grupo não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
@@ -479,6 +479,9 @@ ErrorHandler:
                     Else
                         MsgBox("O Grupo não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
                     End If
+                Catch ex As Exception
+                    ' A number that is not a whole number, such as "1-2", fails before the database.
+                    MsgBox("O Grupo não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
                 End Try
                 Application.DoEvents()
 

@@ -336,12 +336,11 @@ L0:
                     comando.Parameters.AddWithValue("@VersaoSW", strSWVer)
                     comando.Parameters.AddWithValue("@Status", strStatRCP)
                     comando.Parameters.AddWithValue("@IDGrid", strIDRCPGRID)
-                    ' The inserts' errors are caught and dropped, so a receptor that already has
-                    ' its rows keeps them.
+                    ' A failed update is reported and writes nothing more. The inserts' errors below
+                    ' are dropped, so a receptor that already has its rows keeps them.
                     Try
                         comando.ExecuteNonQuery()
                     Catch ExcecaoDesignExterior
-                        ' A receptor that could not be updated keeps its other rows as they were.
                         MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignExterior.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
                         conexaoBD.Close()
                         Exit Sub
@@ -510,6 +509,11 @@ L0:
                         End If
                         conexaoBD.Close()
                         Exit Sub
+                    Catch ex As Exception
+                        ' An ID that is not a whole number, such as "1-2", fails before the database.
+                        MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        conexaoBD.Close()
+                        Exit Sub
                     End Try
 
                     'Inserting in Assinante
@@ -549,6 +553,8 @@ L0:
                         Else
                             MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignReceptor.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
                         End If
+                    Catch ex As Exception
+                        MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
                     End Try
 
                 End If
