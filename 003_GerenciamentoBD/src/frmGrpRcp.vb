@@ -217,8 +217,9 @@ L0:
             .cmdCancelar.Enabled = False
             .cmdEditar.Enabled = True
             .chkListID.Enabled = False
-            ' The list is read again, so the edited checks give way to the stored ones.
-            Call ComboGrupos_SelectedIndexChanged(sender, e)
+            ' The chosen group's list is read again, so the edited checks give way to the stored
+            ' ones.
+            If .ComboGrupos.SelectedIndex <> -1 Then Call ComboGrupos_SelectedIndexChanged(sender, e)
 
         End With
     End Sub
