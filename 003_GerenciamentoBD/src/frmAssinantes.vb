@@ -196,7 +196,7 @@ L0:
                 End While
             Catch ex As Exception
                 ' A failed read is reported, and the grid keeps the rows read before it.
-                MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                AvisarFalhaBD("Não foi possível ler o Banco de Dados.", ex.Message)
             Finally
                 If myReader IsNot Nothing Then myReader.Close()
                 myConnection.Close()
@@ -688,7 +688,7 @@ L0:
 
                         'devolve o erro sql exibido na mensagem abaixo
                         erroSQL = ex.Message.ToString()
-                        MsgBox("Os dados não foram salvos." & vbCrLf & "Erro: " & erroSQL, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        AvisarFalhaBD("Os dados não foram salvos.", erroSQL)
                     End Try
                     Application.DoEvents()
                 End If
@@ -698,7 +698,7 @@ L0:
 
                 'devolve o erro vb exibido na mensagem abaixo
                 ErroVB = ex.Message.ToString()
-                MsgBox("Os dados não foram salvos." & vbCrLf & "Erro: " & ErroVB, MsgBoxStyle.Exclamation, "Falha no BD.")
+                AvisarFalhaBD("Os dados não foram salvos.", ErroVB)
             End Try
             ' Runs after both catches, so the connection opened above is closed on every path that
             ' got past Open.

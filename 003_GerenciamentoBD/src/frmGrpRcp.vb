@@ -70,7 +70,7 @@ L0:
                 Loop
             Catch ex As Exception
                 ' A failed read is reported, and the combo keeps the groups read before it.
-                MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                AvisarFalhaBD("Não foi possível ler o Banco de Dados.", ex.Message)
             Finally
                 If sqlLeitor IsNot Nothing Then sqlLeitor.Close()
                 FdbConect.Close()
@@ -137,7 +137,7 @@ L0:
 
                 Catch ex As Exception
                     ' A failed read is reported, and the list keeps the receivers read before it.
-                    MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                    AvisarFalhaBD("Não foi possível ler o Banco de Dados.", ex.Message)
                 End Try
 
                 sqlLeitor.Close()
@@ -176,7 +176,7 @@ L0:
                     Loop
 
                 Catch exc As Exception
-                    MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & exc.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                    AvisarFalhaBD("Não foi possível ler o Banco de Dados.", exc.Message)
                 End Try
 
                 SqlLeitorP.Close()
@@ -308,7 +308,7 @@ L0:
                 Loop
 
             Catch ex As Exception
-                MsgBox("Os dados não foram salvos." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                AvisarFalhaBD("Os dados não foram salvos.", ex.Message)
             End Try
 
             FdbConect.Close()

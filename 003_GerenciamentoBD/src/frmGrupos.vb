@@ -108,7 +108,7 @@ ErrorHandler:
                 End While
             Catch ex As Exception
                 ' A failed read is reported, and the grid keeps the rows read before it.
-                MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                AvisarFalhaBD("Não foi possível ler o Banco de Dados.", ex.Message)
             Finally
                 If DR IsNot Nothing Then DR.Close()
                 conexao.Close()
@@ -245,7 +245,7 @@ ErrorHandler:
                     Catch ex As Exception
                         ' A failed update is reported, and the reload then shows whatever is still
                         ' stored.
-                        MsgBox("O Grupo não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        AvisarFalhaBD("O Grupo não foi salvo.", ex.Message)
                     End Try
                     Application.DoEvents()
 
@@ -477,11 +477,11 @@ ErrorHandler:
                     If ex.ErrorCode = 335544665 Then
                         MsgBox("O número do Grupo já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
                     Else
-                        MsgBox("O Grupo não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        AvisarFalhaBD("O Grupo não foi salvo.", ex.Message)
                     End If
                 Catch ex As Exception
                     ' A number that is not a whole number, such as "1-2", fails before the database.
-                    MsgBox("O Grupo não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                    AvisarFalhaBD("O Grupo não foi salvo.", ex.Message)
                 End Try
                 Application.DoEvents()
 

@@ -151,7 +151,7 @@ L0:
                 End While
             Catch ex As Exception
                 ' A failed read is reported, and the grid keeps the rows read before it.
-                MsgBox("Não foi possível ler o Banco de Dados." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                AvisarFalhaBD("Não foi possível ler o Banco de Dados.", ex.Message)
             Finally
                 If leitor IsNot Nothing Then leitor.Close()
                 conexaoBD.Close()
@@ -341,7 +341,7 @@ L0:
                     Try
                         comando.ExecuteNonQuery()
                     Catch ExcecaoDesignExterior
-                        MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignExterior.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoDesignExterior.Message)
                         conexaoBD.Close()
                         Exit Sub
                     End Try
@@ -379,7 +379,7 @@ L0:
                         comando.ExecuteNonQuery()
                     Catch ExcecaoDesignExterior
                         ' A receptor that could not be updated keeps its other rows as they were.
-                        MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignExterior.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoDesignExterior.Message)
                         conexaoBD.Close()
                         Exit Sub
                     End Try
@@ -505,13 +505,13 @@ L0:
                         If (ExcecaoDesignReceptor.ErrorCode = 335544665) Then
                             MsgBox("O número do ID já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
                         Else
-                            MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignReceptor.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                            AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoDesignReceptor.Message)
                         End If
                         conexaoBD.Close()
                         Exit Sub
                     Catch ex As Exception
                         ' An ID that is not a whole number, such as "1-2", fails before the database.
-                        MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        AvisarFalhaBD("O Receptor não foi salvo.", ex.Message)
                         conexaoBD.Close()
                         Exit Sub
                     End Try
@@ -551,10 +551,10 @@ L0:
                         If (ExcecaoDesignReceptor.ErrorCode = 335544665) Then
                             MsgBox("O número do ID já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
                         Else
-                            MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ExcecaoDesignReceptor.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                            AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoDesignReceptor.Message)
                         End If
                     Catch ex As Exception
-                        MsgBox("O Receptor não foi salvo." & vbCrLf & "Erro: " & ex.Message, MsgBoxStyle.Exclamation, "Falha no BD.")
+                        AvisarFalhaBD("O Receptor não foi salvo.", ex.Message)
                     End Try
 
                 End If

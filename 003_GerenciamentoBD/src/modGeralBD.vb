@@ -14,6 +14,11 @@ Module modGeralBD
     Public ReadOnly UsuarioBD As String = System.Configuration.ConfigurationManager.AppSettings("UsuarioBD")
     Public ReadOnly SenhaBD As String = System.Configuration.ConfigurationManager.AppSettings("SenhaBD")
 
+    ''' <summary>Tells the user what a database failure stopped, followed by the error's message.</summary>
+    Public Sub AvisarFalhaBD(ByVal aviso As String, ByVal erro As String)
+        MsgBox(aviso & vbCrLf & "Erro: " & erro, MsgBoxStyle.Exclamation, "Falha no BD.")
+    End Sub
+
     ''' <summary>
     ''' Looks the typed user and password up in NOME_SENHA of the database named in ConfigBD.ini.
     ''' A match closes the login and shows the main window; otherwise the buttons come back.
