@@ -74,27 +74,22 @@ Dim bdAtual As String
     End Sub
 
     Private Sub criarBackup(ByVal caminhoBD As String)
-        Dim series As New FirebirdSql.Data.FirebirdClient.FbBackupManager()
-        Dim username As String = UsuarioBD
-        Dim password As String = SenhaBD
-        Dim dataSource As String = "localhost"
+        Dim backup As New FirebirdSql.Data.Services.FbBackup()
 
-        series.ConnectionString = ("User=" + (username + (";Password=" + (password + (";Database=" + (caminhoBD + (";DataSource=" + (dataSource + ";")))))))) & "Character Set=" & "NONE" & ";"
+        backup.ConnectionString = "User=" & UsuarioBD & ";Password=" & SenhaBD & ";Database=" & caminhoBD & ";DataSource=localhost;Character Set=NONE;"
         ' The backup sits beside the database with ".bak" appended, so "dados.gdb" gives
         ' "dados.gdb.bak".
         Dim file As String = caminhoBD & ".bak"
-        series.ServiceName = "service_mgr"
-        series.BackupFiles.Add(New FirebirdSql.Data.FirebirdClient.FbBackupFile(file, 2048))
-        series.Verbose = True
+        backup.BackupFiles.Add(New FirebirdSql.Data.Services.FbBackupFile(file, 2048))
+        backup.Verbose = True
         ' MetadataOnly backs up the schema without table rows.
-        series.Options = FirebirdSql.Data.FirebirdClient.FbBackupFlags.MetadataOnly
-        series.Action = FirebirdSql.Data.FirebirdClient.FbBackupAction.Backup
+        backup.Options = FirebirdSql.Data.Services.FbBackupFlags.MetadataOnly
 
         Try
             ' Backup failures are caught and ignored here, so the create handler still shows its
             ' success message and loads the new file.
-            series.Execute()
-        Catch exception As Exception
+            backup.Execute()
+        Catch ex As Exception
         End Try
     End Sub
 
