@@ -44,7 +44,7 @@ Public Class frmAssinantes
     ''' </summary>
     Private Sub LerArquivoConfigAssinantes()
         'verifica o local onde se econtra o banco de dados
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         ' Any runtime error from here to Exit Sub resumes at the next statement. With an empty
         ' grid, each Rows(0) and Item(x, 0) access fails on its own, and the fields simply keep
         ' their previous text.
@@ -101,7 +101,7 @@ Public Class frmAssinantes
         End With
         ' Keeps the normal path from falling into the handler below.
         Exit Sub
-L0:
+ErrorHandler:
         ' Skips the failing statement and carries on. Errors from PreencherGridAssinantes land
         ' here too and continue after the call.
         Resume Next
@@ -223,7 +223,7 @@ L0:
         'Evento que detecta as teclas de seta do mouse
         'pressionadas entre células para que os textboxes
         'sejam atualizados
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim linha, RowCount As Integer
         With Me
             ' RowCount is used only by the button check at the end.
@@ -270,7 +270,7 @@ L0:
             End If
         End With
         Exit Sub
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
@@ -279,7 +279,7 @@ L0:
     ''' </summary>
     Private Sub DataGrid_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGrid.MouseUp
         'Atribui os dados de acordo com o da célula selecionada
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim linha, RowCount As Integer
         With Me
             RowCount = .DataGrid.Rows.Count
@@ -321,7 +321,7 @@ L0:
             End If
         End With
         Exit Sub
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 

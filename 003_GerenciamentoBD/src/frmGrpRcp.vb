@@ -16,7 +16,7 @@ Public Class frmGrpRcp
     Private Sub LerArquivoConfigGruposXRecep()
         ' Any error skips to the next statement. If filling the combo fails, the form still opens
         ' with an empty combo.
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
 
         With Me
 
@@ -32,7 +32,7 @@ Public Class frmGrpRcp
         End With
 
         Exit Sub
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 

@@ -55,7 +55,7 @@ Public Class frmReceptores
 
         ' Any failing statement is skipped and the next one runs. With an empty grid, the row 0
         ' lines all fail and the fields keep their old text.
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
 
         With Me
             ' Without the config file, caminhoBD stays unset and the grid is never loaded.
@@ -83,7 +83,7 @@ Public Class frmReceptores
 
         Exit Sub
 
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
@@ -866,7 +866,7 @@ L0:
     End Sub
 
     Private Sub DataGrid_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles DataGrid.KeyUp
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim qtdLinhas As Integer
         Dim intLinhaAtual As Integer
 
@@ -893,12 +893,12 @@ L0:
 
         Exit Sub
 
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
     Private Sub DataGrid_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGrid.MouseUp
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
 
         Dim qtdLinhas As Integer
         Dim intLinhaAtual As Integer
@@ -924,13 +924,13 @@ L0:
 
         Exit Sub
 
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
     Private Sub cmdProximo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdProximo.Click
 
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim intLinhaAtual As Integer
         Dim LinhaMax As Integer
 
@@ -962,12 +962,12 @@ L0:
         End With
         Exit Sub
 
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
     Private Sub cmdAnterior_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdAnterior.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
 
         Dim LinAtual As Integer
 
@@ -1003,13 +1003,13 @@ L0:
 
         Exit Sub
 
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
     Private Sub cmdFim_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFim.Click
 
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
         Dim UltimaLinha As Integer
 
 
@@ -1033,12 +1033,12 @@ L0:
 
         Exit Sub
 
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
     Private Sub cmdInicio_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdInicio.Click
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
 
         Dim PrimeiraLinha As Integer
 
@@ -1063,7 +1063,7 @@ L0:
 
         Exit Sub
 
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
@@ -1072,7 +1072,7 @@ L0:
     ''' and the next tick tries again.
     ''' </summary>
     Private Sub tmrFlagReceptores_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrFlagReceptores.Tick
-        On Error GoTo L0
+        On Error GoTo ErrorHandler
 
         If System.IO.File.Exists("C:\NetProg\FLAG") Then
             System.IO.File.Delete("C:\NetProg\FLAG")
@@ -1080,7 +1080,7 @@ L0:
 
         Exit Sub
 
-L0:
+ErrorHandler:
         Resume Next
     End Sub
 
