@@ -269,10 +269,10 @@ ErrorHandler:
         Dim strHWVer As String
         Dim strSWVer As String
         Dim valorVazio As Object
-        Dim ExcecaoDesignExterior As FbException
-        Dim ExcecaoDesignAssinante As FbException
-        Dim ExcecaoDesignAut As FbException
-        Dim ExcecaoDesignGrupo As FbException
+        Dim ExcecaoReceptor As FbException
+        Dim ExcecaoAssinante As FbException
+        Dim ExcecaoAut As FbException
+        Dim ExcecaoGrupo As FbException
 
 
         With Me
@@ -340,8 +340,8 @@ ErrorHandler:
                     ' are dropped, so a receptor that already has its rows keeps them.
                     Try
                         comando.ExecuteNonQuery()
-                    Catch ExcecaoDesignExterior
-                        AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoDesignExterior.Message)
+                    Catch ExcecaoReceptor
+                        AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoReceptor.Message)
                         conexaoBD.Close()
                         Exit Sub
                     End Try
@@ -351,8 +351,8 @@ ErrorHandler:
                     comandoInsertAss.Parameters.AddWithValue("@ID", strIDRCP)
                     Try
                         comandoInsertAss.ExecuteNonQuery()
-                    Catch ExcecaoDesignAssinante
-                        ExcecaoDesignAssinante.Message.ToString()
+                    Catch ExcecaoAssinante
+                        ExcecaoAssinante.Message.ToString()
                     End Try
 
                     'Inserting in Autorizações
@@ -360,8 +360,8 @@ ErrorHandler:
                     comandoInsertAut.Parameters.AddWithValue("@ID", strIDRCP)
                     Try
                         comandoInsertAut.ExecuteNonQuery()
-                    Catch ExcecaoDesignAut
-                        ExcecaoDesignAut.Message.ToString()
+                    Catch ExcecaoAut
+                        ExcecaoAut.Message.ToString()
                     End Try
 
                 ' MORTO removes the receptor's messages, subscriber, authorization and group rows.
@@ -377,9 +377,9 @@ ErrorHandler:
                     comando.Parameters.AddWithValue("@IDGrid", strIDRCPGRID)
                     Try
                         comando.ExecuteNonQuery()
-                    Catch ExcecaoDesignExterior
+                    Catch ExcecaoReceptor
                         ' A receptor that could not be updated keeps its other rows as they were.
-                        AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoDesignExterior.Message)
+                        AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoReceptor.Message)
                         conexaoBD.Close()
                         Exit Sub
                     End Try
@@ -389,8 +389,8 @@ ErrorHandler:
                     comandoDel.Parameters.AddWithValue("@IDGrid", strIDRCPGRID)
                     Try
                         comandoDel.ExecuteNonQuery()
-                    Catch ExcecaoDesignExterior
-                        ExcecaoDesignExterior.Message.ToString()
+                    Catch ExcecaoReceptor
+                        ExcecaoReceptor.Message.ToString()
                     End Try
 
                     'Delete in Assinante
@@ -398,8 +398,8 @@ ErrorHandler:
                     comandoDel.Parameters.AddWithValue("@IDGrid", strIDRCPGRID)
                     Try
                         comandoDel.ExecuteNonQuery()
-                    Catch ExcecaoDesignAssinante
-                        ExcecaoDesignAssinante.Message.ToString()
+                    Catch ExcecaoAssinante
+                        ExcecaoAssinante.Message.ToString()
                     End Try
 
                     'Delete in Autorização
@@ -407,8 +407,8 @@ ErrorHandler:
                     comandoDel.Parameters.AddWithValue("@IDGrid", strIDRCPGRID)
                     Try
                         comandoDel.ExecuteNonQuery()
-                    Catch ExcecaoDesignAut
-                        ExcecaoDesignAut.Message.ToString()
+                    Catch ExcecaoAut
+                        ExcecaoAut.Message.ToString()
                     End Try
 
                     'Delete in Grupo X Receptor
@@ -416,8 +416,8 @@ ErrorHandler:
                     comandoDel.Parameters.AddWithValue("@IDGrid", strIDRCPGRID)
                     Try
                         comandoDel.ExecuteNonQuery()
-                    Catch ExcecaoDesignGrupo
-                        ExcecaoDesignGrupo.Message.ToString()
+                    Catch ExcecaoGrupo
+                        ExcecaoGrupo.Message.ToString()
                     End Try
 
                 End If
@@ -445,9 +445,9 @@ ErrorHandler:
         Dim strHWVer As String
         Dim strSWVer As String
         Dim valorVazio As Object
-        Dim ExcecaoDesignReceptor As FbException
-        Dim ExcecaoDesignAssinante As FbException
-        Dim ExcecaoDesignAut As FbException
+        Dim ExcecaoReceptor As FbException
+        Dim ExcecaoAssinante As FbException
+        Dim ExcecaoAut As FbException
 
         With Me
 
@@ -499,13 +499,13 @@ ErrorHandler:
                     comando.Parameters.AddWithValue("@Status", strStatRCP)
                     Try
                         comando.ExecuteNonQuery()
-                    Catch ExcecaoDesignReceptor
+                    Catch ExcecaoReceptor
                         ' An ID already in use has its own message; any other failure is reported
                         ' with the database's message. Either way nothing more is written.
-                        If (ExcecaoDesignReceptor.ErrorCode = 335544665) Then
+                        If (ExcecaoReceptor.ErrorCode = 335544665) Then
                             MsgBox("O número do ID já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
                         Else
-                            AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoDesignReceptor.Message)
+                            AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoReceptor.Message)
                         End If
                         conexaoBD.Close()
                         Exit Sub
@@ -521,8 +521,8 @@ ErrorHandler:
                     comandoIn.Parameters.AddWithValue("@ID", strIDRCP)
                     Try
                         comandoIn.ExecuteNonQuery()
-                    Catch ExcecaoDesignAssinante
-                        ExcecaoDesignAssinante.Message.ToString()
+                    Catch ExcecaoAssinante
+                        ExcecaoAssinante.Message.ToString()
                     End Try
 
                     'Inserting in Autorizações
@@ -530,8 +530,8 @@ ErrorHandler:
                     aut.Parameters.AddWithValue("@ID", strIDRCP)
                     Try
                         aut.ExecuteNonQuery()
-                    Catch ExcecaoDesignAut
-                        ExcecaoDesignAut.Message.ToString()
+                    Catch ExcecaoAut
+                        ExcecaoAut.Message.ToString()
                     End Try
                     Application.DoEvents()
 
@@ -547,11 +547,11 @@ ErrorHandler:
                     comando.Parameters.AddWithValue("@Status", strStatRCP)
                     Try
                         comando.ExecuteNonQuery()
-                    Catch ExcecaoDesignReceptor
-                        If (ExcecaoDesignReceptor.ErrorCode = 335544665) Then
+                    Catch ExcecaoReceptor
+                        If (ExcecaoReceptor.ErrorCode = 335544665) Then
                             MsgBox("O número do ID já está cadastrado no Banco de Dados. Por favor digite outro.", MsgBoxStyle.Information, "Info")
                         Else
-                            AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoDesignReceptor.Message)
+                            AvisarFalhaBD("O Receptor não foi salvo.", ExcecaoReceptor.Message)
                         End If
                     Catch ex As Exception
                         AvisarFalhaBD("O Receptor não foi salvo.", ex.Message)
