@@ -227,7 +227,7 @@ ErrorHandler:
     Private Sub cmdSalvar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalvar.Click
         'SALVA AS MODIFICAÇÕES DE ASSINANTES NO GRUPO
 
-        Dim sqlA As String
+        Dim idReceptor As String
         Dim i As Integer
         Dim grupo As String
 
@@ -259,7 +259,7 @@ ErrorHandler:
                 Dim contador As Integer = 0
                 Do While contador <= .chkListID.Items.Count - 1
 
-                    sqlA = .chkListID.Items.Item(contador).ToString 'captura o ID e realiza a operação
+                    idReceptor = .chkListID.Items.Item(contador).ToString 'captura o ID e realiza a operação
 
                     Dim sqlB As String
 
@@ -273,7 +273,7 @@ ErrorHandler:
                         sqlB = "insert into GRP_X_RCP (GRUPO, ID_RECEPTOR) values (@GRUPO, @ID_RECEPTOR)"
                         sqlComand = New FirebirdSql.Data.FirebirdClient.FbCommand(sqlB, FdbConect)
                         sqlComand.Parameters.AddWithValue("@GRUPO", grupo)
-                        sqlComand.Parameters.AddWithValue("@ID_RECEPTOR", sqlA)
+                        sqlComand.Parameters.AddWithValue("@ID_RECEPTOR", idReceptor)
 
                         Try
                             'inclusão do ID no grupo
@@ -289,7 +289,7 @@ ErrorHandler:
                         'CASO O ID NÃO ESTEJA CHECK O PROGRAMA REALIZA O DELETE DO MESMO
                         sqlB = "delete from GRP_X_RCP where ID_RECEPTOR = @ID_RECEPTOR and GRUPO = @GRUPO"
                         sqlComand = New FirebirdSql.Data.FirebirdClient.FbCommand(sqlB, FdbConect)
-                        sqlComand.Parameters.AddWithValue("@ID_RECEPTOR", sqlA)
+                        sqlComand.Parameters.AddWithValue("@ID_RECEPTOR", idReceptor)
                         sqlComand.Parameters.AddWithValue("@GRUPO", grupo)
 
                         Try
