@@ -799,19 +799,15 @@ ErrorHandler:
             Case Is = 1
                 ByteEmm(0) = 0
                 ByteEmm(1) = Val("&H" & Mid(Hex(Numero), 1, 1))
-                Exit Select
             Case Is = 2
                 ByteEmm(0) = 0
                 ByteEmm(1) = Val("&H" & Mid(Hex(Numero), 1, 2))
-                Exit Select
             Case Is = 3
                 ByteEmm(0) = Val("&H" & Mid(Hex(Numero), 1, 1))
                 ByteEmm(1) = Val("&H" & Mid(Hex(Numero), 2, 2))
-                Exit Select
             Case Is = 4
                 ByteEmm(0) = Val("&H" & Mid(Hex(Numero), 1, 2))
                 ByteEmm(1) = Val("&H" & Mid(Hex(Numero), 3, 2))
-                Exit Select
         End Select
     End Sub
 
@@ -824,19 +820,15 @@ ErrorHandler:
             Case Is = 1
                 ByteEmm(2) = 0
                 ByteEmm(3) = Val("&H" & Mid(Hex(ID), 1, 1))
-                Exit Select
             Case Is = 2
                 ByteEmm(2) = 0
                 ByteEmm(3) = Val("&H" & Mid(Hex(ID), 1, 2))
-                Exit Select
             Case Is = 3
                 ByteEmm(2) = Val("&H" & Mid(Hex(ID), 1, 1))
                 ByteEmm(3) = Val("&H" & Mid(Hex(ID), 2, 2))
-                Exit Select
             Case Is = 4
                 ByteEmm(2) = Val("&H" & Mid(Hex(ID), 1, 2))
                 ByteEmm(3) = Val("&H" & Mid(Hex(ID), 3, 2))
-                Exit Select
         End Select
     End Sub
 
@@ -849,19 +841,15 @@ ErrorHandler:
             Case Is = 1
                 ByteEmm(4) = 0
                 ByteEmm(5) = Val("&H" & Mid(Hex(stsPrograma), 1, 1))
-                Exit Select
             Case Is = 2
                 ByteEmm(4) = 0
                 ByteEmm(5) = Val("&H" & Mid(Hex(stsPrograma), 1, 2))
-                Exit Select
             Case Is = 3
                 ByteEmm(4) = Val("&H" & Mid(Hex(stsPrograma), 1, 1))
                 ByteEmm(5) = Val("&H" & Mid(Hex(stsPrograma), 2, 2))
-                Exit Select
             Case Is = 4
                 ByteEmm(4) = Val("&H" & Mid(Hex(stsPrograma), 1, 2))
                 ByteEmm(5) = Val("&H" & Mid(Hex(stsPrograma), 3, 2))
-                Exit Select
         End Select
     End Sub
 
