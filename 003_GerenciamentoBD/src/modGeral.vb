@@ -30,8 +30,7 @@ Module modGeral
         ' Values longer than 499 characters come back cut short, because one of the 500 slots
         ' holds the terminating null.
         Dim sb As New StringBuilder(500)
-        Dim num_bytes As Int32
-        num_bytes = GetPrivateProfileString(section_name, _
+        GetPrivateProfileString(section_name, _
             key_name, default_value, sb, 500, file_name)
         ' A missing file, section or key yields default_value.
         Return sb.ToString
