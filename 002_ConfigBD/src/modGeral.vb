@@ -208,66 +208,52 @@ Module modGeral
 
             DBcon.Open()
 
-            Dim nome As String
-            Dim senha As String
-            Dim acesso As String
+            ' A failed update reaches the caller, which reports it instead of its success message.
+            Try
+                Dim nome As String
+                Dim senha As String
+                Dim acesso As String
 
-            'Atualiza nome e senha de cada acesso preenchido
-            'TLMKT
-            nome = .txtNomeTlmkt.Text
-            senha = .txtSenhaTlmkt.Text
-            acesso = "TLMKT"
-            If nome <> "" And senha <> "" Then
-                DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("update NOME_SENHA set NOME = @NOME, SENHA = @SENHA where ACESSO = @ACESSO", DBcon)
-                DBSql.Parameters.AddWithValue("@NOME", nome)
-                DBSql.Parameters.AddWithValue("@SENHA", senha)
-                DBSql.Parameters.AddWithValue("@ACESSO", acesso)
-                Try
+                'Atualiza nome e senha de cada acesso preenchido
+                'TLMKT
+                nome = .txtNomeTlmkt.Text
+                senha = .txtSenhaTlmkt.Text
+                acesso = "TLMKT"
+                If nome <> "" And senha <> "" Then
+                    DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("update NOME_SENHA set NOME = @NOME, SENHA = @SENHA where ACESSO = @ACESSO", DBcon)
+                    DBSql.Parameters.AddWithValue("@NOME", nome)
+                    DBSql.Parameters.AddWithValue("@SENHA", senha)
+                    DBSql.Parameters.AddWithValue("@ACESSO", acesso)
                     DBSql.ExecuteNonQuery()
-                Catch ex As Exception
-                    ' The caller reports the failure instead of its success message.
-                    DBcon.Close()
-                    Throw
-                End Try
-            End If
+                End If
 
-            'Tecnico
-            nome = .txtNomeTec.Text
-            senha = .txtSenhaTec.Text
-            acesso = "TECNICO"
-            If nome <> "" And senha <> "" Then
-                DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("update NOME_SENHA set NOME = @NOME, SENHA = @SENHA where ACESSO = @ACESSO", DBcon)
-                DBSql.Parameters.AddWithValue("@NOME", nome)
-                DBSql.Parameters.AddWithValue("@SENHA", senha)
-                DBSql.Parameters.AddWithValue("@ACESSO", acesso)
-                Try
+                'Tecnico
+                nome = .txtNomeTec.Text
+                senha = .txtSenhaTec.Text
+                acesso = "TECNICO"
+                If nome <> "" And senha <> "" Then
+                    DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("update NOME_SENHA set NOME = @NOME, SENHA = @SENHA where ACESSO = @ACESSO", DBcon)
+                    DBSql.Parameters.AddWithValue("@NOME", nome)
+                    DBSql.Parameters.AddWithValue("@SENHA", senha)
+                    DBSql.Parameters.AddWithValue("@ACESSO", acesso)
                     DBSql.ExecuteNonQuery()
-                Catch ex As Exception
-                    ' The caller reports the failure instead of its success message.
-                    DBcon.Close()
-                    Throw
-                End Try
-            End If
+                End If
 
 
-            'Full
-            nome = .txtNomeFull.Text
-            senha = .txtSenhaFull.Text
-            acesso = "FULL"
-            If nome <> "" And senha <> "" Then
-                DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("update NOME_SENHA set NOME = @NOME, SENHA = @SENHA where ACESSO = @ACESSO", DBcon)
-                DBSql.Parameters.AddWithValue("@NOME", nome)
-                DBSql.Parameters.AddWithValue("@SENHA", senha)
-                DBSql.Parameters.AddWithValue("@ACESSO", acesso)
-                Try
+                'Full
+                nome = .txtNomeFull.Text
+                senha = .txtSenhaFull.Text
+                acesso = "FULL"
+                If nome <> "" And senha <> "" Then
+                    DBSql = New FirebirdSql.Data.FirebirdClient.FbCommand("update NOME_SENHA set NOME = @NOME, SENHA = @SENHA where ACESSO = @ACESSO", DBcon)
+                    DBSql.Parameters.AddWithValue("@NOME", nome)
+                    DBSql.Parameters.AddWithValue("@SENHA", senha)
+                    DBSql.Parameters.AddWithValue("@ACESSO", acesso)
                     DBSql.ExecuteNonQuery()
-                Catch ex As Exception
-                    ' The caller reports the failure instead of its success message.
-                    DBcon.Close()
-                    Throw
-                End Try
-            End If
-            DBcon.Close()
+                End If
+            Finally
+                DBcon.Close()
+            End Try
         End With
     End Sub
 
